@@ -1,0 +1,11 @@
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+
+
+Partial Public Class frmPrint
+    Inherits System.Windows.Forms.Form
+#Region " Windows Form Designer generated code "
+
+#End Region
+
+End Class

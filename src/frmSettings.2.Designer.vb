@@ -1,0 +1,54 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboSoundForMatch As System.Windows.Forms.ComboBox
+    Friend WithEvents btnChecksound As System.Windows.Forms.Button
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxButtons As System.Windows.Forms.GroupBox
+    Public WithEvents TabLotterySettings As System.Windows.Forms.TabPage
+    Friend WithEvents btnCancelSettings As System.Windows.Forms.Button
+    Friend WithEvents lbl_MP_Spacing As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_V_Bottom As System.Windows.Forms.Label
+    Friend WithEvents lbl_V_TOP As System.Windows.Forms.Label
+    Friend WithEvents lbl_H_Space As System.Windows.Forms.Label
+    Friend WithEvents lbl_H_Adjust As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxPayOutOptions As System.Windows.Forms.GroupBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents btnPrintPayoutChoices As System.Windows.Forms.Button
+    Friend WithEvents txtPayChoice_H_Space As System.Windows.Forms.TextBox
+    Friend WithEvents lblPayChoice_H_Space As System.Windows.Forms.Label
+    Friend WithEvents txtPayChoice_H_Align As System.Windows.Forms.TextBox
+    Friend WithEvents lblPayChoice_H_Align As System.Windows.Forms.Label
+    Friend WithEvents lblPayChoice_V_Align As System.Windows.Forms.Label
+    Friend WithEvents txtPayChoice_V_Align As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBoxDownArrow As System.Windows.Forms.PictureBox
+    Friend WithEvents chkUsePowerfallURLToGetDrawings As System.Windows.Forms.CheckBox
+    Friend WithEvents lblUsePowerfallURLToGetDrawings As System.Windows.Forms.Label
+    Friend WithEvents btnInI As System.Windows.Forms.Button
+    Friend WithEvents txtStateToAddToInI_FileForPrinterSettings As System.Windows.Forms.TextBox
+    Friend WithEvents btnSavePrinterSettings As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxSlipNumbers As System.Windows.Forms.GroupBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents txtSlipNumbers_V_Align As System.Windows.Forms.TextBox
+    Friend WithEvents btntxtSlipNumbersAlign As System.Windows.Forms.Button
+    Friend WithEvents txtSlipNumbers_H_Align As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBoxDownArrow2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDownArrow3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDownArrow4 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlArrorBox As System.Windows.Forms.Panel
+    Friend WithEvents lblScrollDown As System.Windows.Forms.Label
+    Friend WithEvents grpboxLoadDataBaseSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents optLoadPartialDatabase As System.Windows.Forms.RadioButton
+    Friend WithEvents optLoadFullDatabase As System.Windows.Forms.RadioButton
+    Friend WithEvents btnEditDatabaseLoadDate As System.Windows.Forms.Button
+    Friend WithEvents btnDefaultToDatabaseLoadDate As System.Windows.Forms.Button
+    Friend WithEvents btnCancelDatabaseLoadDate As System.Windows.Forms.Button
+    Friend WithEvents txtDateToSave As System.Windows.Forms.TextBox
+End Class
