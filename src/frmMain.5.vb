@@ -22,6 +22,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private cbo6Active As Boolean = False
     Private isMouseDown As Boolean = False
+    'Step of the flashing register link, counted by Timer1_Tick
+    Private myCounter As Integer = 0
     ''' <summary>
     ''' VB runs field initializers after MyBase.New() but before the constructor body, so frmSplash
     ''' receives this form before InitializeComponent has created its controls.

@@ -454,7 +454,7 @@ Partial Public Class frmMain
             ' Each row of AllNumbers has its column 7 formatted as a long date, so the date list
             ' follows the row order of AllNumbers.
             For I2 = 0 To AllNumbers.GetUpperBound(0)
-                StrSelectedDrawingDate = Format(AllNumbers(I2, 7), "long date")
+                StrSelectedDrawingDate = Strings.Format(AllNumbers(I2, 7), "long date")
                 FM.cboDateToCheck.Items.Add(StrSelectedDrawingDate)
             Next
             FM.cboDateToCheck.EndUpdate()
@@ -490,7 +490,7 @@ Partial Public Class frmMain
 
             FM.lblPowerPlay.Text = "x" & AllNumbers(0, 6)
             For I2 = 0 To AllNumbers.GetUpperBound(0)
-                StrSelectedDrawingDate = Format(AllNumbers(I2, 7), "long date")
+                StrSelectedDrawingDate = Strings.Format(AllNumbers(I2, 7), "long date")
                 FM.cboDateToCheck.Items.Add(StrSelectedDrawingDate)
             Next
             'sets to first date and displays numbers drawn (ball order ready for easy print)

@@ -128,7 +128,7 @@ Partial Public Class frmPrint
         'This will open the Settings form to change printer settings and other options.
         'and after loading it, it will set the timer to enable the timer function.
 
-        gCallingFormIsPrintForm = True
+        CallingFormIsPrintForm = True
         FST = New frmSettings(FormMain)
         ' The timer is enabled before ShowDialog because ShowDialog blocks until the settings form
         ' closes. The tick still runs inside the modal message loop and sets the form's Opacity to

@@ -341,7 +341,7 @@ ByVal ctrTextbox2 As TextBox, ByVal ctrTextbox3 As TextBox)
         btnInI.Visible = True
 
 
-        Dim CurrentState As String = Left(gCurrentState, 2)
+        Dim CurrentState As String = Strings.Left(gCurrentState, 2)
         Dim IniState As String = "--"
         btnInI.Text = "OverWrite the setting for """ & IniState & """ with the current settings for """ & CurrentState & """."
         txtStateToAddToInI_FileForPrinterSettings.Text = CurrentState

@@ -471,6 +471,25 @@ End Function
 	End Sub
 	
 	''' <summary>
+	''' Undoes an edit of the two maximum-number boxes: the stored maximums are shown again and the
+	''' boxes return to the locked state that a successful Save leaves.
+	''' </summary>
+	Private Sub btnCancelSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelSettings.Click
+		
+		SetTextBoxesHighestNumbersFromGlobalVariables()
+		ColorTextBoxesWhite()
+		ErrorProvider2.SetError(txtMaxi5LotteryNumbers, "")
+		ErrorProvider2.SetError(txtMaxPowerball, "")
+		btnSave.Visible = False
+		btnCancelSettings.Visible = False
+		
+		btnEdit.Visible = True
+		txtMaxi5LotteryNumbers.Enabled = False
+		txtMaxPowerball.Enabled = False
+		
+	End Sub
+	
+	''' <summary>
 	''' Reads both boxes, validates the white-ball box first and the extra-ball box only if that
 	''' passes, then asks once before storing. A failed check exits with nothing saved and the error
 	''' already shown by the check.
