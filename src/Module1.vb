@@ -288,6 +288,9 @@ Module Module1
         ''The HumptyDumptyDumpty code is what makes the Registration work.
         HumptyDumptyDumpty1()
 
+        ''Write the settings that a first run is missing.
+        Registery.MakeKeys()
+
         ''Populate the global game variable with either PB or MM
         gGAME = GetSetting(ProgramNameInRegistry, "Program Settings", "Game", "")
         ' The code is upper-cased only for this comparison, so a stored "pb" still selects the

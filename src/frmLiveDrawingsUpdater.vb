@@ -66,6 +66,8 @@ Public Class frmLiveDrawingsUpdater
     ''' the last one on file, then reads the posted results and lists the lines newer than the file.
     ''' </summary>
     Private Sub AutomaticallyCheckForNew_PB_Drawings()
+        ' Mono's X11 driver hangs when controls are changed off the UI thread: the check runs there.
+        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForNew_PB_Drawings)) : Exit Sub
         'Here we will calculate how many drawing need to be added
         NumberOfThatShouldBeAvaable = 0
 
@@ -405,6 +407,8 @@ Public Class frmLiveDrawingsUpdater
     ''' there.
     ''' </summary>
     Private Sub AutomaticallyCheckForNew_MM_Drawings()
+        ' Mono's X11 driver hangs when controls are changed off the UI thread: the check runs there.
+        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForNew_MM_Drawings)) : Exit Sub
         'Here we will calculate how many drawing need to be added
         NumberOfThatShouldBeAvaable = 0
 

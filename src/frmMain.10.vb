@@ -519,6 +519,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        ' Application.Exit below raises Closing again under Mono; the second pass lets the form close.
+        If MainFormClosing = True Then Exit Sub
         ' MainFormClosing is set before anything else so other code can tell the main form is
         ' shutting down.
         MainFormClosing = True

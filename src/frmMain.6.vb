@@ -30,7 +30,7 @@ Partial Public Class frmMain
         Dim PBImage As Bitmap
         ' The image file is loaded from ProgramPath, so it has to exist in the program folder when
         ' the game is switched.
-        PBImage = New Bitmap(ProgramPath & "\" & "PB.bmp")
+        PBImage = New Bitmap(New MemoryStream(File.ReadAllBytes(ProgramPath & "\" & "PB.bmp")))
         PictureBox1.Image = PBImage
         Call GetStateFromRegistry()
         ' Mid starting at character 6 drops the first five characters of gCurrentState; for
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         SaveSetting("The Lottery Picker", "Program Settings", "Game", gGAME)
 
         Dim MMImage As Bitmap
-        MMImage = New Bitmap(ProgramPath & "\" & "MM.bmp")
+        MMImage = New Bitmap(New MemoryStream(File.ReadAllBytes(ProgramPath & "\" & "MM.bmp")))
         PictureBox1.Image = MMImage
         Call GetStateFromRegistry()
         Text = "The Lottery Picker 2007 - (" & Mid(gCurrentState, 6, Len(gCurrentState)) & ") - Press F2 to change State"
@@ -379,6 +379,7 @@ Partial Public Class frmMain
     End Function
 
     Function LoadformSplash()
+        FS.Show()
     End Function
     Function CloseFormSplash()
         ' The splash is closed through TimerSplashClose; this call only starts that timer.

@@ -196,7 +196,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Function SwitchToPowerball()
         'LOAD IN NEW PICTURES
-        PictureBox1.Image = New Bitmap(ProgramPath & "\PB.bmp")
+        PictureBox1.Image = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(ProgramPath & "\PB.bmp")))
         LoadPowerballStatesOntoComboBox()
         Me.Text = "Print play slips (Powerball)"
         '#######################################
@@ -214,7 +214,7 @@ Partial Public Class frmPrint
     ''' </summary>
     Function SwitchToMegaMillions()
         'LOAD IN NEW PICTURES
-        PictureBox1.Image = New Bitmap(ProgramPath & "\MM.bmp")
+        PictureBox1.Image = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(ProgramPath & "\MM.bmp")))
         LoadMegaMillionsStatesOntoComboBox()
         Me.Text = "Print play slips (Mega Millions)"
         lblAskForPlaySlps.Text = "MEGA MILLIONS HAS RECENTLY CHANGED THE NUMBER MATRIX ON THE WHITE BALLS FROM (1-52) to (1-56) and MEGA BALL FROM (1-52) to (1-46) … " & _
