@@ -1,0 +1,241 @@
+Imports System.Threading
+Imports System.Reflection
+
+' Every test class shares one program folder and one settings store, so none may run in parallel.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program as a user starts it: Module1.Main on its own UI thread, from a program folder
+''' that holds fresh copies of the shipped data files. A test acts on the windows through Run (waits)
+''' and Post (returns at once, for actions that open a modal window), and answers the modal windows
+''' the program opens.
+''' </summary>
+Public Class ProgramDriver
+    Implements IDisposable
+
+    ''' <summary>
+    ''' Module1 fixes the PrintSet.ini path from the current directory once, so all tests share this
+    ''' folder; FreshInstall puts the shipped files back before each start.
+    ''' </summary>
+    Public Shared ReadOnly ProgramFolder As String = MakeProgramFolder()
+    Private Shared ReadOnly ShippedFolder As String = AppDomain.CurrentDomain.BaseDirectory
+
+    Public MainForm As frmMain
+    Private UiThread As Thread
+    Private StartError As Exception
+
+    Private Shared Function MakeProgramFolder() As String
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "LotteryPickerTests-" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(Folder)
+        Environment.CurrentDirectory = Folder
+        Return Folder
+    End Function
+
+    ''' <summary>
+    ''' The state of a new install: the shipped data files, no keeper files, no stored settings.
+    ''' </summary>
+    Public Shared Sub FreshInstall()
+        Environment.CurrentDirectory = ProgramFolder
+        For Each OldFile In Directory.GetFiles(ProgramFolder)
+            File.Delete(OldFile)
+        Next
+        For Each Name In New String() {"AllNumbers.mwm", "MegaData.mwm", "PrintSet.ini", "PB.bmp", "MM.bmp", "MISC13.ICO", "MISC15.ICO", "PayRed.bmp", "Lottery PayPal Logo.bmp", "libuser32stub.so"}
+            If File.Exists(Path.Combine(ShippedFolder, Name)) Then File.Copy(Path.Combine(ShippedFolder, Name), Path.Combine(ProgramFolder, Name), True)
+        Next
+        Directory.CreateDirectory(Path.Combine(ProgramFolder, "Test Files"))
+        For Each Name In New String() {"Test.win", "Test1.mmb"}
+            File.Copy(Path.Combine(ShippedFolder, "Test Files", Name), Path.Combine(ProgramFolder, "Test Files", Name), True)
+        Next
+        Try
+            DeleteSetting("The Lottery Picker")
+        Catch ex As ArgumentException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A user's saved setting, written before the program starts.
+    ''' </summary>
+    Public Shared Sub Setting(ByVal Section As String, ByVal Key As String, ByVal Value As String)
+        SaveSetting("The Lottery Picker", Section, Key, Value)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the history file of a game: the given rows ("01,02,03,04,05,06,2") are the newest
+    ''' drawings, dated on the last draw days up to today; older draw days back to the game's first
+    ''' drawing get filler rows, so the history is complete and up to date.
+    ''' </summary>
+    Public Shared Sub WriteHistory(ByVal Game As String, ByVal ParamArray NewestRows() As String)
+        Dim DrawDays As DayOfWeek() = If(Game = "PB", {DayOfWeek.Wednesday, DayOfWeek.Saturday}, {DayOfWeek.Tuesday, DayOfWeek.Friday})
+        Dim First As Date = If(Game = "PB", #11/5/1997#, #9/6/1996#)
+        Dim Lines As New List(Of String)
+        Dim Filler As New Random(7)
+        Dim Day As Date = Today
+        Do While Day >= First
+            If Array.IndexOf(DrawDays, Day.DayOfWeek) >= 0 Then
+                Dim Row As String
+                If Lines.Count < NewestRows.Length Then
+                    Row = NewestRows(Lines.Count)
+                Else
+                    Dim Balls As New SortedSet(Of Integer)
+                    Do While Balls.Count < 5
+                        Balls.Add(Filler.Next(1, 56))
+                    Loop
+                    Row = String.Join(",", Balls.Select(Function(b) b.ToString("00"))) & "," & Filler.Next(1, 43).ToString("00") & "," & Filler.Next(2, 5)
+                End If
+                Lines.Add(Row & "," & Day.ToString("MM/dd/yyyy"))
+            End If
+            Day = Day.AddDays(-1)
+        Loop
+        File.WriteAllLines(Path.Combine(ProgramFolder, If(Game = "PB", "AllNumbers.mwm", "MegaData.mwm")), Lines)
+    End Sub
+
+    ''' <summary>
+    ''' Starts Module1.Main and waits until the main window has loaded and its splash has closed.
+    ''' The automatic drawing download is turned off unless a test has set it.
+    ''' </summary>
+    Public Shared Function Start() As ProgramDriver
+        If GetSetting("The Lottery Picker", "Preferences", "AutoGetPBDrawings", "") = "" Then Setting("Preferences", "AutoGetPBDrawings", "False")
+        If GetSetting("The Lottery Picker", "Preferences", "AutoGetMMDrawings", "") = "" Then Setting("Preferences", "AutoGetMMDrawings", "False")
+        Dim Driver As New ProgramDriver
+        Driver.UiThread = New Thread(Sub()
+                                         Try
+                                             Module1.Main()
+                                         Catch ex As Exception
+                                             Driver.StartError = ex
+                                         End Try
+                                     End Sub)
+        Driver.UiThread.SetApartmentState(ApartmentState.STA)
+        Driver.UiThread.IsBackground = True
+        Driver.UiThread.Start()
+        Driver.WaitUntil(Function() Driver.FindForm(Of frmMain)() IsNot Nothing, "the main window")
+        Driver.MainForm = Driver.FindForm(Of frmMain)()
+        Driver.WaitUntil(Function() Driver.Run(Function() Driver.MainForm.Visible AndAlso Not MainFormLoading AndAlso Not Driver.MainForm.TimerSplashClose.Enabled), "the end of loading")
+        Return Driver
+    End Function
+
+    ''' <summary>
+    ''' Runs an action on the program's UI thread and waits for it.
+    ''' </summary>
+    Public Function Run(Of T)(ByVal Action As Func(Of T)) As T
+        Dim Target As Control = AnyForm()
+        Return CType(Target.Invoke(Action), T)
+    End Function
+
+    Public Sub Run(ByVal Action As Action)
+        AnyForm().Invoke(Action)
+    End Sub
+
+    ''' <summary>
+    ''' Starts an action on the UI thread without waiting, for actions that open a modal window.
+    ''' </summary>
+    Public Sub Post(ByVal Action As Action)
+        AnyForm().BeginInvoke(Action)
+    End Sub
+
+    Private Function AnyForm() As Control
+        If MainForm IsNot Nothing AndAlso Not MainForm.IsDisposed Then Return MainForm
+        For Each OpenForm As Form In Application.OpenForms
+            If OpenForm.IsHandleCreated AndAlso Not OpenForm.IsDisposed Then Return OpenForm
+        Next
+        Throw New InvalidOperationException("The program has no open window.")
+    End Function
+
+    ''' <summary>
+    ''' The first open window of the given type, or Nothing.
+    ''' </summary>
+    Public Function FindForm(Of T As Form)() As T
+        If StartError IsNot Nothing Then Throw New Exception("The program stopped", StartError)
+        Try
+            For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If TypeOf OpenForm Is T AndAlso OpenForm.IsHandleCreated AndAlso OpenForm.Visible Then Return CType(OpenForm, T)
+            Next
+        Catch ex As InvalidOperationException
+            ' The list changed while it was read; the caller asks again.
+        End Try
+        Return Nothing
+    End Function
+
+    Public Function WaitForForm(Of T As Form)() As T
+        WaitUntil(Function() FindForm(Of T)() IsNot Nothing, GetType(T).Name)
+        Dim Found As T = FindForm(Of T)()
+        ' Let the window finish its Load handler before the test acts on it.
+        Run(Sub() Application.DoEvents())
+        Return Found
+    End Function
+
+    Public Sub WaitUntil(ByVal Condition As Func(Of Boolean), ByVal What As String, Optional ByVal Seconds As Integer = 60)
+        Dim Limit As Date = Now.AddSeconds(Seconds)
+        Do
+            If StartError IsNot Nothing Then Throw New Exception("The program stopped", StartError)
+            Try
+                If Condition() Then Exit Sub
+            Catch ex As InvalidOperationException
+                ' A window handle was not there yet.
+            End Try
+            If Now > Limit Then Throw New TimeoutException("Waited in vain for " & What & ". Open: " & OpenFormsText())
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Waits for a message box, presses the button with the given text and returns the message.
+    ''' </summary>
+    Public Function AnswerMessage(Optional ByVal ButtonText As String = "OK") As String
+        Dim Box As Form = Nothing
+        WaitUntil(Function()
+                      Box = FindMessageBox()
+                      Return Box IsNot Nothing
+                  End Function, "a message box")
+        Dim Message As String = MessageText(Box)
+        Run(Sub()
+                For Each Item As Control In Box.Controls
+                    If TypeOf Item Is Button AndAlso Item.Text.Replace("&", "") = ButtonText Then
+                        CType(Item, Button).PerformClick()
+                        Exit Sub
+                    End If
+                Next
+                Throw New InvalidOperationException("No button " & ButtonText & " on the message: " & Message)
+            End Sub)
+        WaitUntil(Function() Box.IsDisposed OrElse Not Box.Visible, "the message box to close")
+        Return Message
+    End Function
+
+    Public Function FindMessageBox() As Form
+        For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If OpenForm.GetType().Name = "MessageBoxForm" AndAlso OpenForm.Visible Then Return OpenForm
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function MessageText(ByVal Box As Form) As String
+        Dim TextField As FieldInfo = Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return CStr(TextField.GetValue(Box))
+    End Function
+
+    Private Function OpenFormsText() As String
+        Dim Names As New List(Of String)
+        For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            Names.Add(OpenForm.GetType().Name & If(OpenForm.GetType().Name = "MessageBoxForm", "(" & MessageText(OpenForm) & ")", ""))
+        Next
+        Return String.Join(", ", Names)
+    End Function
+
+    ''' <summary>
+    ''' Closes the program as a user does (File, Exit) and waits for Main to return.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If UiThread Is Nothing OrElse Not UiThread.IsAlive Then Exit Sub
+        Try
+            Post(Sub() MainForm.Close())
+            If Not UiThread.Join(20000) Then UiThread.Abort()
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
+    Public ReadOnly Property Ended As Boolean
+        Get
+            Return Not UiThread.IsAlive
+        End Get
+    End Property
+
+End Class
