@@ -1882,10 +1882,9 @@ Module Module1
         Dim i As Integer
         Const PowerballColumn As Integer = 5
 
-        ' Column 5 of rows 0 through GetUpperBound(0) - 1 is joined with commas, and
-        ' RemoveEndComma then drops the trailing comma. For a table with rows 0 to 2, rows 0 and 1
-        ' are included.
-        For i = 0 To AllNumbers.GetUpperBound(0) - 1
+        ' Column 5 of every row is joined with commas, and RemoveEndComma then drops the trailing
+        ' comma.
+        For i = 0 To AllNumbers.GetUpperBound(0)
             strOfPowerballNumbers = strOfPowerballNumbers & AllNumbers(i, PowerballColumn) & ","
         Next
 
@@ -2166,7 +2165,7 @@ Module Module1
 
             If j > -1 Then
                 k = NumberOfStringOccurances - i
-                j = EliminateDuplicateNuumbers.IndexOf(NumberToCheck, i, k)
+                j = EliminateDuplicateNuumbers.IndexOf(CStr(NumberToCheck), i, k)
                 If j = -1 Then Exit For
                 HowManyFound = HowManyFound + 1
                 i = j

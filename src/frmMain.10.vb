@@ -440,7 +440,7 @@ Partial Public Class frmMain
                 ' Exactly five commas means six numbers. Anything else is rejected, and the flash
                 ' timer restarts so the label goes back to flashing.
                 If NumberOfCommasFound(intLen, strBoxOfNumbers) <> 5 Then '// make suure contains 5 commas, 6 numbers
-                    If strBoxOfNumbers <> Nothing Then
+                    If strBoxOfNumbers <> Nothing And lstShowSelected.SelectedIndex <> -1 Then
                         lstShowSelected.SetSelected(lstShowSelected.SelectedIndex, False)
                     End If
                     MsgBox("That is not a valid number!" & vbNewLine & vbNewLine & "Please click directly in the number...", MsgBoxStyle.Exclamation, "The Lottery Picker 2007")

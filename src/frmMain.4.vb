@@ -352,7 +352,7 @@ Partial Public Class frmMain
         'cboNoNumbers
         '
         Me.cboNoNumbers.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cboNoNumbers.DropDownWidth = 2
+        Me.cboNoNumbers.DropDownWidth = 80
         Me.cboNoNumbers.Location = New System.Drawing.Point(263, 110)
         Me.cboNoNumbers.Name = "cboNoNumbers"
         Me.cboNoNumbers.Size = New System.Drawing.Size(80, 21)

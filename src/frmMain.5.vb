@@ -198,13 +198,13 @@ Partial Public Class frmMain
                 'into decending order of times drawn.
                 If Len(CStr(HowManyFound)) < 2 And Len(CStr(NumberToCheck)) < 2 Then
                     ' The padding keeps the ball number starting at character 11 of the row.
-                    ' "Found 5   7s" and "Found 12  7s" both put 7 at character 11, with "s" at
+                    ' "Found 5   7s", "Found 12  7s" and "Found 123 7s" all put 7 at character 11, with "s" at
                     ' 12. GetMostDrawnBallsForEachRow relies on this layout to read the ball back
                     ' out of the list box.
                     WholeRow(NimberOfLines) = "Found " & HowManyFound & "   " & NumberToCheck & "s  in column " & Row
 
                 ElseIf Len(CStr(NumberToCheck)) < 2 Then
-                    WholeRow(NimberOfLines) = "Found " & HowManyFound & "  " & NumberToCheck & "s  in column " & Row
+                    WholeRow(NimberOfLines) = "Found " & HowManyFound & Space(4 - Len(CStr(HowManyFound))) & NumberToCheck & "s  in column " & Row
 
                 ElseIf Len(CStr(HowManyFound)) < 2 Then
                     WholeRow(NimberOfLines) = "Found " & HowManyFound & "   " & NumberToCheck & "s in column " & Row
@@ -213,7 +213,7 @@ Partial Public Class frmMain
                     WholeRow(NimberOfLines) = lstShowSelected.Items.Add("Found " & HowManyFound & "   " & NumberToCheck & "s in column " & Row)
 
                 Else
-                    WholeRow(NimberOfLines) = "Found " & HowManyFound & "  " & NumberToCheck & "s in column " & Row
+                    WholeRow(NimberOfLines) = "Found " & HowManyFound & Space(4 - Len(CStr(HowManyFound))) & NumberToCheck & "s in column " & Row
 
                 End If
 

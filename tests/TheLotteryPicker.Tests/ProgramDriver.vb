@@ -1,5 +1,6 @@
 Imports System.Threading
 Imports System.Reflection
+Imports System.Collections
 
 ' Every test class shares one program folder and one settings store, so none may run in parallel.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -197,6 +198,8 @@ Public Class ProgramDriver
                 Throw New InvalidOperationException("No button " & ButtonText & " on the message: " & Message)
             End Sub)
         WaitUntil(Function() Box.IsDisposed OrElse Not Box.Visible, "the message box to close")
+        ' Returns once the program has gone on to its next message or window.
+        Run(Sub() Application.DoEvents())
         Return Message
     End Function
 
@@ -231,6 +234,32 @@ Public Class ProgramDriver
         Catch ex As InvalidOperationException
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A control that a form keeps private, by its field name.
+    ''' </summary>
+    Public Shared Function Field(Of T)(ByVal Owner As Object, ByVal Name As String) As T
+        Return CType(Owner.GetType().GetField(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(Owner), T)
+    End Function
+
+    ''' <summary>
+    ''' Calls an event handler that the form joins at run time (context menu items), as a click does.
+    ''' </summary>
+    Public Shared Sub Handler(ByVal Owner As Object, ByVal Name As String)
+        Owner.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Owner, {Owner, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Writes a keeper file into the program folder and makes it the last one used.
+    ''' </summary>
+    Public Shared Sub WriteKeepers(ByVal FileName As String, ByVal ParamArray Rows() As String)
+        File.WriteAllLines(Path.Combine(ProgramFolder, FileName), Rows)
+        Setting("Program Settings", "Last Keeper File", FileName)
+    End Sub
+
+    Public Function Items(ByVal List As Object) As String()
+        Return Run(Function() CType(List.Items, IList).Cast(Of Object).Select(Function(i) CStr(i)).ToArray())
+    End Function
 
     Public ReadOnly Property Ended As Boolean
         Get
