@@ -550,9 +550,9 @@ Partial Public Class frmMain
             Case "MM" : URLStr = DefaultURLMM
         End Select
         Try
-            ' Process.Start with a URL opens it in the default browser. A failure is shown as a
+            ' The browser is started with the URL, as the help pages are. A failure is shown as a
             ' message rather than ending the program.
-            Process.Start(URLStr)
+            Process.Start("IExplore.exe", URLStr)
         Catch ex As Exception
             ' Show an error message.
             MsgBox("Can't load Web page" & vbCrLf & ex.Message & vbCrLf & vbCrLf &

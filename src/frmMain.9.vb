@@ -566,7 +566,7 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The link's LinkData is the target passed to Process.Start, so the shell opens it. In VB
+    ''' The link's LinkData is the target passed to the browser, which opens it. In VB
     ''' string comparison Nothing equals "", so an empty link also falls to the message box. A
     ''' failure to start is reported with a firewall hint.
     ''' </summary>
@@ -575,7 +575,7 @@ Partial Public Class frmMain
         Try
 
             If Not url = Nothing Then
-                Process.Start(url)
+                Process.Start("IExplore.exe", url)
             Else
                 MessageBox.Show("Item clicked: " & url)
             End If

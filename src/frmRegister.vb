@@ -209,7 +209,7 @@ Public Class frmRegister
             ' displayed. Because And evaluates both sides, a Nothing target throws from StartsWith
             ' and is reported by the Catch.
             If "" <> target And target.StartsWith("https") Then
-                System.Diagnostics.Process.Start(target)
+                System.Diagnostics.Process.Start("IExplore.exe", target)
                 Me.WindowState = FormWindowState.Minimized
             Else
                 MessageBox.Show("Item clicked: " & target)

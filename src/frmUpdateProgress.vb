@@ -419,6 +419,6 @@ Public Class frmUpdateProgress
         Dim LinkUri As Uri = Nothing
         If Not Uri.TryCreate(LinkText, UriKind.Absolute, LinkUri) Then Exit Sub
         If LinkUri.Scheme <> Uri.UriSchemeHttp AndAlso LinkUri.Scheme <> Uri.UriSchemeHttps AndAlso LinkUri.Scheme <> Uri.UriSchemeMailto Then Exit Sub
-        Process.Start(LinkUri.AbsoluteUri)
+        Process.Start("IExplore.exe", LinkUri.AbsoluteUri)
     End Sub
 End Class

@@ -40,12 +40,13 @@ Public Class ProgramDriver
         For Each OldFile In Directory.GetFiles(ProgramFolder)
             File.Delete(OldFile)
         Next
-        For Each Name In New String() {"AllNumbers.mwm", "MegaData.mwm", "PrintSet.ini", "PB.bmp", "MM.bmp", "MISC13.ICO", "MISC15.ICO", "PayRed.bmp", "Lottery PayPal Logo.bmp", "libuser32stub.so"}
-            If File.Exists(Path.Combine(ShippedFolder, Name)) Then File.Copy(Path.Combine(ShippedFolder, Name), Path.Combine(ProgramFolder, Name), True)
+        For Each Name In New String() {"AllNumbers.mwm", "MegaData.mwm", "PrintSet.ini", "index.htm", "PB.bmp", "MM.bmp", "MISC13.ICO", "MISC15.ICO", "PayRed.bmp", "Lottery PayPal Logo.bmp", "libuser32stub.so"}
+            File.Copy(Path.Combine(ShippedFolder, Name), Path.Combine(ProgramFolder, Name), True)
         Next
-        Directory.CreateDirectory(Path.Combine(ProgramFolder, "Test Files"))
-        For Each Name In New String() {"Test.win", "Test1.mmb"}
-            File.Copy(Path.Combine(ShippedFolder, "Test Files", Name), Path.Combine(ProgramFolder, "Test Files", Name), True)
+        For Each Shipped In Directory.GetFiles(Path.Combine(ShippedFolder, "Test Files")).Concat(Directory.GetFiles(Path.Combine(ShippedFolder, "Lottery Help"), "*", SearchOption.AllDirectories))
+            Dim Copy As String = Path.Combine(ProgramFolder, Shipped.Substring(ShippedFolder.Length).TrimStart(Path.DirectorySeparatorChar))
+            Directory.CreateDirectory(Path.GetDirectoryName(Copy))
+            File.Copy(Shipped, Copy, True)
         Next
         Try
             DeleteSetting("The Lottery Picker")
@@ -259,6 +260,19 @@ Public Class ProgramDriver
 
     Public Function Items(ByVal List As Object) As String()
         Return Run(Function() CType(List.Items, IList).Cast(Of Object).Select(Function(i) CStr(i)).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' Waits for the browser stand-in to report a page or address and returns its report.
+    ''' </summary>
+    Public Function WaitForBrowser(ByVal Page As String) As String
+        Dim Log As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "browser-stand-in.log")
+        Dim Report As String = Nothing
+        WaitUntil(Function()
+                      If File.Exists(Log) Then Report = File.ReadAllLines(Log).LastOrDefault(Function(l) l.Contains(Page))
+                      Return Report IsNot Nothing
+                  End Function, "the browser to open " & Page)
+        Return Report
     End Function
 
     Public ReadOnly Property Ended As Boolean
