@@ -171,4 +171,31 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PrintPreviewAndPrintAllKeepers()
+        Using Program = StartWith("01 02 03 04 05 06", "11 12 13 14 15 16")
+            Dim Main = Program.MainForm
+            Program.Post(Sub() Main.mnuFilePrintPreview.PerformClick())
+            Dim Preview = Program.WaitForForm(Of PrintPreviewDialog)()
+            Program.Run(Sub() Preview.Close())
+
+            Dim Since As Date = Now
+            Program.Post(Sub() Main.mnuFilePrintKeepers.PerformClick())
+            Dim Dialog As Form = Nothing
+            Program.WaitUntil(Function()
+                                  Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                                  Return Dialog IsNot Nothing
+                              End Function, "the print dialog")
+            Program.Run(Sub() Dialog.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
+            Dim Printout = Program.WaitForPrintout(Since)
+            Assert.Contains("01 02 03 04 05 06", Printout)
+            Assert.Contains("11 12 13 14 15 16", Printout)
+
+            ' With no keeper file left there is nothing to print.
+            File.Delete(Path.Combine(ProgramDriver.ProgramFolder, "Mine.win"))
+            Program.Post(Sub() Main.mnuFilePrintKeepers.PerformClick())
+            Assert.StartsWith("An error occurred printing the file - ", Program.AnswerMessage())
+        End Using
+    End Sub
+
 End Class

@@ -275,6 +275,31 @@ Public Class ProgramDriver
         Return Report
     End Function
 
+    ''' <summary>
+    ''' The folder where the PDF printer puts its files: ~/PDF of the printing user (from
+    ''' /etc/passwd, as CUPS looks the home up).
+    ''' </summary>
+    Public Shared Function PdfFolder() As String
+        Dim Entry As String = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":"))
+        Return Path.Combine(Entry.Split(":"c)(5), "PDF")
+    End Function
+
+    ''' <summary>
+    ''' Waits for the PDF printer to write a file newer than Since and returns its text.
+    ''' </summary>
+    Public Function WaitForPrintout(ByVal Since As Date) As String
+        Dim Printed As FileInfo = Nothing
+        WaitUntil(Function()
+                      Printed = If(Directory.Exists(PdfFolder()), New DirectoryInfo(PdfFolder()).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= Since AndAlso f.Length > 0).FirstOrDefault(), Nothing)
+                      Return Printed IsNot Nothing
+                  End Function, "a printout", 120)
+        Thread.Sleep(1000)
+        Dim ToText As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Printed.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Text As String = ToText.StandardOutput.ReadToEnd()
+        ToText.WaitForExit()
+        Return Text
+    End Function
+
     Public ReadOnly Property Ended As Boolean
         Get
             Return Not UiThread.IsAlive
