@@ -438,15 +438,15 @@ Partial Public Class frmAddKeeperNumbers
         Next
         NewKeeper = Trim(NewKeeper)
 
-        ' The duplicate test runs on the joined string before PutStringsInOrderLowToHightest is
-        ' called. Nothing is written when a match is found.
+        ' The row is put in order first, as the keeper rows are, so a row typed in another order
+        ' is found too. Nothing is written when a match is found.
+        PutStringsInOrderLowToHightest(NewKeeper)
+
         If FormMain.FoundMatchingRowInKeepersBox(NewKeeper) = True Then
             MsgBox("That number has already been selected and will not be added.", MsgBoxStyle.Exclamation, "The Lottery Picker 2007")
             Exit Sub
         End If
 
-
-        PutStringsInOrderLowToHightest(NewKeeper)
 
         'adds the new entry to the listbox straight from the text box using a different method.
         Dim PositionHolder As Integer
@@ -477,8 +477,8 @@ Partial Public Class frmAddKeeperNumbers
         length = Len(FormMain.NumberOfKeepers.Text)
         'takes off the word keepers and changes string to number
         currentnumber = Val(Mid(FormMain.NumberOfKeepers.Text, 1, length - 8))
-        'adds one to the number and changes it back into a string.
-        FormMain.NumberOfKeepers.Text = currentnumber + 1 & " Keepers"
+        'adds one to the number and changes it back into a string; an edit keeps the count.
+        If EditRequest = False Then FormMain.NumberOfKeepers.Text = currentnumber + 1 & " Keepers"
 
         ' Clearing the boxes fires TextChanged for each one, which also removes any error icons.
         For i = 0 To 5
