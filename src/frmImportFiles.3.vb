@@ -264,6 +264,8 @@ Partial Public Class frmImportFiles
         ' Grows by one element with each repeated row; it stays Nothing when no row repeats, and
         ' the final report depends on that.
         Dim FoundDuplicateNumberLines() As String
+        ' Rows of a file analyzed before, typed or browsed, are not carried into this one.
+        lstHiddenListBox.Items.Clear()
 
         '/// Check to see if a file name was actually REtrieved from user.
         If FileExist(gFileNameToImport_FullPath) = False Then

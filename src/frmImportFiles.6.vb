@@ -9,6 +9,8 @@ Partial Public Class frmImportFiles
     ''' Runs on every keystroke, so editing even one character of the path drops the confirmation.
     ''' </summary>
     Private Sub txtExportPath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtExportPath.TextChanged
+        ' A typed path is the export folder as much as a browsed one.
+        gLastExportedPath = Trim(txtExportPath.Text)
         lblConfirmFilePaths.Text = "Confirm Export Path"
         lblConfirmFilePaths.ForeColor = Color.Red
         ' The confirm box is cleared before Next is disabled, so the form is never left with Next

@@ -120,11 +120,17 @@ Public Class ProgramDriver
     ''' </summary>
     Public Function Run(Of T)(ByVal Action As Func(Of T)) As T
         Dim Target As Control = AnyForm()
-        Return CType(Target.Invoke(Action), T)
+        Dim Pending As IAsyncResult = Target.BeginInvoke(Action)
+        ' An action that opens a modal window unexpectedly would wait for ever.
+        If Not Pending.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("The program did not finish the action. Open: " & OpenFormsText())
+        Return CType(Target.EndInvoke(Pending), T)
     End Function
 
     Public Sub Run(ByVal Action As Action)
-        AnyForm().Invoke(Action)
+        Run(Function()
+                Action()
+                Return True
+            End Function)
     End Sub
 
     ''' <summary>
@@ -230,6 +236,13 @@ Public Class ProgramDriver
     Public Sub Dispose() Implements IDisposable.Dispose
         If UiThread Is Nothing OrElse Not UiThread.IsAlive Then Exit Sub
         Try
+            ' A user closes the open dialogs before the main window; they are closed the same way.
+            For Attempt As Integer = 1 To 10
+                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot MainForm AndAlso f.Visible AndAlso Not TypeOf f Is frmSplash)
+                If Dialog Is Nothing Then Exit For
+                Post(Sub() Dialog.Close())
+                WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "a dialog to close", 10)
+            Next
             Post(Sub() MainForm.Close())
             If Not UiThread.Join(20000) Then UiThread.Abort()
         Catch ex As InvalidOperationException
@@ -246,8 +259,8 @@ Public Class ProgramDriver
     ''' <summary>
     ''' Calls an event handler that the form joins at run time (context menu items), as a click does.
     ''' </summary>
-    Public Shared Sub Handler(ByVal Owner As Object, ByVal Name As String)
-        Owner.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Owner, {Owner, EventArgs.Empty})
+    Public Shared Sub Handler(ByVal Owner As Object, ByVal Name As String, Optional ByVal Args As EventArgs = Nothing)
+        Owner.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Owner, {Owner, If(Args, EventArgs.Empty)})
     End Sub
 
     ''' <summary>
