@@ -578,6 +578,8 @@ Public Class frmAdd_All_Files
         If ThisDayNumber = Tuesday OrElse ThisDayNumber = Wednesday Then
             DateTemporary = DateAdd(DateInterval.Day, 3, datOLDDateofFirstNumberOnList)
         End If
+        ' A last drawing on another weekday has no next draw day here; the calendar shows the day after it.
+        If DateTemporary = Nothing Then DateTemporary = DateAdd(DateInterval.Day, 1, datOLDDateofFirstNumberOnList)
         PictureBox1.Visible = False
         Label4.Visible = False
         Label2.Text = "Select the date in PURPLE for this drawing"
@@ -649,6 +651,7 @@ Public Class frmAdd_All_Files
         If ThisDayNumber = Tuesday OrElse ThisDayNumber = Wednesday Then
             DateTemporary = DateAdd(DateInterval.Day, 3, datOld)
         End If
+        If DateTemporary = Nothing Then DateTemporary = DateAdd(DateInterval.Day, 1, datOld)
 
 
         ' DateForNewDrawing is written before any check, so a rejected pick still overwrites it;

@@ -19,7 +19,7 @@ Partial Public Class frmMain
             sWriteFile = "AllNumbers.mwm"
         End If
         If gGAME = "MM" Then
-            sWriteFile = "MEGADATA.mwm"
+            sWriteFile = "MegaData.mwm"
         End If
         ' The StreamWriter path constructor replaces any existing file, so the history on disk
         ' ends up exactly as the array holds it.
@@ -60,8 +60,8 @@ Partial Public Class frmMain
             sReadFile = "AllNumbers.mwm"
         End If
         If gGAME = "MM" Then
-            ' Windows file names ignore case, so this is the same file SaveFile writes as
-            ' "MEGADATA.mwm".
+            ' The same name SaveFile writes, letter for letter, as file names are case-sensitive
+            ' outside Windows.
             sReadFile = "MegaData.mwm"
         End If
 

@@ -112,6 +112,12 @@ Public Class ProgramDriver
         Driver.WaitUntil(Function() Driver.FindForm(Of frmMain)() IsNot Nothing, "the main window")
         Driver.MainForm = Driver.FindForm(Of frmMain)()
         Driver.WaitUntil(Function() Driver.Run(Function() Driver.MainForm.Visible AndAlso Not MainFormLoading AndAlso Not Driver.MainForm.TimerSplashClose.Enabled), "the end of loading")
+        ' With an out-of-date history the program says so once loaded; the user clicks OK.
+        Dim Notice = Driver.FindForm(Of frmDB_OutOfDateMessage)()
+        If Notice IsNot Nothing Then
+            Driver.Run(Sub() Notice.btnOK.PerformClick())
+            Driver.WaitUntil(Function() Notice.IsDisposed OrElse Not Notice.Visible, "the out-of-date notice to close")
+        End If
         Return Driver
     End Function
 
