@@ -302,6 +302,17 @@ Public Class frmMatchingNumbers
         Dim k2 As Integer
         Dim GetData As Integer
         Dim MoneyWon As Double                                 'money won from ONE row of keeper numbers
+        ' The ladder below is written with the Powerball payouts; for Mega Millions these locals
+        ' hold the Mega Millions payouts under the same names, as the single-drawing check pays.
+        Dim PowerballPayment As String = If(gGAME = "MM", MegaBallPayment, Module1.PowerballPayment)
+        Dim OneAndPowerballPayment As String = If(gGAME = "MM", OneAndMegaBallPayment, Module1.OneAndPowerballPayment)
+        Dim TwoAndPowerballPayment As String = If(gGAME = "MM", TwoAndMegaBallPayment, Module1.TwoAndPowerballPayment)
+        Dim ThreePayment As String = If(gGAME = "MM", ThreePaymentMM, Module1.ThreePayment)
+        Dim ThreeAndPowerballPayment As String = If(gGAME = "MM", ThreeAndMegaBallPayment, Module1.ThreeAndPowerballPayment)
+        Dim FourPayment As String = If(gGAME = "MM", FourPaymentMM, Module1.FourPayment)
+        Dim FourAndPowerballPayment As String = If(gGAME = "MM", FourAndMegaBallPayment, Module1.FourAndPowerballPayment)
+        Dim FivePayment As String = If(gGAME = "MM", FivePaymentMM, Module1.FivePayment)
+        Dim FiveAndPowerballPayment As String = If(gGAME = "MM", FiveAndMegaBallPayment, Module1.FiveAndPowerballPayment)
 
         ' With no keeper rows there is nothing to scan, so a message is written and the cursor
         ' restored. The progress bar and balls are left untouched.
@@ -388,20 +399,22 @@ Public Class frmMatchingNumbers
                         ' that shifts later positions, and a nonblank line must yield at least six
                         ' parts for index 5 to exist.
                         CompareToKeepers = TheNumbers.Split(CChar(TheSpace))     'one row of keeper numbers
+                        ' Keeper and drawn numbers are made two digits, as the single-drawing
+                        ' check does, so "5" and "05" compare equal.
+                        For KeeperIndex = 0 To 5
+                            CompareToKeepers(KeeperIndex) = Make_It_A_Two_Digit_Number(CStr(CompareToKeepers(KeeperIndex)))
+                        Next KeeperIndex
 
                         CH1 = CompareToKeepers(5)   'the keeper's powerball number
 
-                        ArrayToCheck(0) = TheWinNumber1
-                        ArrayToCheck(1) = TheWinNumber2
-                        ArrayToCheck(2) = TheWinNumber3
-                        ArrayToCheck(3) = TheWinNumber4
-                        ArrayToCheck(4) = TheWinNumber5
-                        ArrayToCheck(5) = TheWinNumber6
+                        ArrayToCheck(0) = Make_It_A_Two_Digit_Number(TheWinNumber1)
+                        ArrayToCheck(1) = Make_It_A_Two_Digit_Number(TheWinNumber2)
+                        ArrayToCheck(2) = Make_It_A_Two_Digit_Number(TheWinNumber3)
+                        ArrayToCheck(3) = Make_It_A_Two_Digit_Number(TheWinNumber4)
+                        ArrayToCheck(4) = Make_It_A_Two_Digit_Number(TheWinNumber5)
+                        ArrayToCheck(5) = Make_It_A_Two_Digit_Number(TheWinNumber6)
 
-                        ' The comparisons here are plain string equality with no padding, so
-                        ' keeper and drawing must be written in the same digit form: "7" does not
-                        ' equal "07".
-                        ThePowerNumber = TheWinNumber6
+                        ThePowerNumber = ArrayToCheck(5)
 
                         If ThePowerNumber = CH1 Then
                             bolPB6 = True

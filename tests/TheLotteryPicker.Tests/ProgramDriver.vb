@@ -62,17 +62,19 @@ Public Class ProgramDriver
     End Sub
 
     ''' <summary>
-    ''' Writes the history file of a game: the given rows ("01,02,03,04,05,06,2") are the newest
-    ''' drawings, dated on the last draw days up to today; older draw days back to the game's first
-    ''' drawing get filler rows, so the history is complete and up to date.
+    ''' Writes the history file of a game, up to date: the given rows ("01,02,03,04,05,06,2") are
+    ''' the newest drawings, dated on the last draw days up to today; the draw days between them and
+    ''' the shipped history get filler rows, and the shipped history follows.
     ''' </summary>
     Public Shared Sub WriteHistory(ByVal Game As String, ByVal ParamArray NewestRows() As String)
+        Dim HistoryFile As String = Path.Combine(ProgramFolder, If(Game = "PB", "AllNumbers.mwm", "MegaData.mwm"))
+        Dim Shipped As String() = File.ReadAllLines(Path.Combine(ShippedFolder, Path.GetFileName(HistoryFile)))
+        Dim ShippedNewest As Date = Date.ParseExact(Shipped(0).Split(","c)(7), "MM/dd/yyyy", Nothing)
         Dim DrawDays As DayOfWeek() = If(Game = "PB", {DayOfWeek.Wednesday, DayOfWeek.Saturday}, {DayOfWeek.Tuesday, DayOfWeek.Friday})
-        Dim First As Date = If(Game = "PB", #11/5/1997#, #9/6/1996#)
         Dim Lines As New List(Of String)
         Dim Filler As New Random(7)
         Dim Day As Date = Today
-        Do While Day >= First
+        Do While Day > ShippedNewest OrElse Lines.Count < NewestRows.Length
             If Array.IndexOf(DrawDays, Day.DayOfWeek) >= 0 Then
                 Dim Row As String
                 If Lines.Count < NewestRows.Length Then
@@ -88,7 +90,8 @@ Public Class ProgramDriver
             End If
             Day = Day.AddDays(-1)
         Loop
-        File.WriteAllLines(Path.Combine(ProgramFolder, If(Game = "PB", "AllNumbers.mwm", "MegaData.mwm")), Lines)
+        Lines.AddRange(Shipped.Where(Function(l) Date.ParseExact(l.Split(","c)(7), "MM/dd/yyyy", Nothing) <= Day))
+        File.WriteAllLines(HistoryFile, Lines)
     End Sub
 
     ''' <summary>
