@@ -412,17 +412,19 @@ Public Class frmRandomNumbers
             Find_Number_Of_Duplicates(NumberToCheck, HowManyFound, EliminateDuplicateNuumbers)
             If HowManyFound <> 0 Then
 
-                If Len(HowManyFound) < 2 And Len(NumberToCheck) < 2 Then
+                ' The digits are counted in the text of each number (Len of an Integer is its size
+                ' in bytes), so the ball always starts at character 11, as the main form lays it out.
+                If Len(CStr(HowManyFound)) < 2 And Len(CStr(NumberToCheck)) < 2 Then
                     WholeRow(NimberOfLines) = "Found " & HowManyFound & "   " & NumberToCheck & "s  in column " & Row
 
-                ElseIf Len(NumberToCheck) < 2 Then
-                    WholeRow(NimberOfLines) = "Found " & HowManyFound & "  " & NumberToCheck & "s  in column " & Row
+                ElseIf Len(CStr(NumberToCheck)) < 2 Then
+                    WholeRow(NimberOfLines) = "Found " & HowManyFound & Space(4 - Len(CStr(HowManyFound))) & NumberToCheck & "s  in column " & Row
 
-                ElseIf Len(HowManyFound) < 2 Then
+                ElseIf Len(CStr(HowManyFound)) < 2 Then
                     WholeRow(NimberOfLines) = "Found " & HowManyFound & "   " & NumberToCheck & "s in column " & Row
 
                 Else
-                    WholeRow(NimberOfLines) = "Found " & HowManyFound & "  " & NumberToCheck & "s in column " & Row
+                    WholeRow(NimberOfLines) = "Found " & HowManyFound & Space(4 - Len(CStr(HowManyFound))) & NumberToCheck & "s in column " & Row
                 End If
                 TimesFound.SetValue(HowManyFound, (NimberOfLines))
                 aSortItems.SetValue(NumberToCheck, NimberOfLines)
@@ -833,9 +835,10 @@ Public Class frmRandomNumbers
             Exit Sub
         End If
 
-        ' The upper bound equals the checked count from the label, so the array has one spare slot
-        ' beyond the rows; the loops below stop one short of UBound for that reason.
-        Dim aSelectedNumbersToPrint(CInt(lblNumberItemsSelected.Text()))
+        ' The upper bound equals the checked count, taken from the list itself since the label can
+        ' lag behind a toggled row, so the array has one spare slot beyond the rows; the loops
+        ' below stop one short of UBound for that reason.
+        Dim aSelectedNumbersToPrint(ChkLstKeepers.CheckedIndices.Count)
         Dim KeeperBoxToCheckAgainsts() As String
         Dim KeeperBoxToCheckAgainsts_Reverse() As String
         Dim NewEntries() As String
