@@ -63,9 +63,9 @@ Public Class frmStats
         If C4.Checked Then Passed_Column_Number = 3
         If C5.Checked Then Passed_Column_Number = 4
         If C6.Checked Then Passed_Column_Number = 5
-        ' The row count comes from FormMain.lstAllNumbers, and each row is compared with the row
+        ' The row count comes from FormMain.lstAllNumbers, and each row but the last is compared with the row
         ' after it.
-        For numbers_looped_index As Integer = 0 To FormMain.lstAllNumbers.Items.Count - 1
+        For numbers_looped_index As Integer = 0 To FormMain.lstAllNumbers.Items.Count - 2
             ' Val turns the stored text into a number, so leading zeros or spaces do not stop a
             ' match. For example, " 7" and "7" both give 7.
             Dim Number1 As Integer = Val(AllNumbers(numbers_looped_index, Passed_Column_Number))
