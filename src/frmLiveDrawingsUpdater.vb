@@ -67,7 +67,7 @@ Public Class frmLiveDrawingsUpdater
     ''' </summary>
     Private Sub AutomaticallyCheckForNew_PB_Drawings()
         ' Mono's X11 driver hangs when controls are changed off the UI thread: the check runs there.
-        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForNew_PB_Drawings)) : Exit Sub
+        If FormMain.InvokeRequired Then FormMain.Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForNew_PB_Drawings)) : Exit Sub
         'Here we will calculate how many drawing need to be added
         NumberOfThatShouldBeAvaable = 0
 
@@ -408,7 +408,7 @@ Public Class frmLiveDrawingsUpdater
     ''' </summary>
     Private Sub AutomaticallyCheckForNew_MM_Drawings()
         ' Mono's X11 driver hangs when controls are changed off the UI thread: the check runs there.
-        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForNew_MM_Drawings)) : Exit Sub
+        If FormMain.InvokeRequired Then FormMain.Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForNew_MM_Drawings)) : Exit Sub
         'Here we will calculate how many drawing need to be added
         NumberOfThatShouldBeAvaable = 0
 
@@ -681,7 +681,7 @@ Public Class frmLiveDrawingsUpdater
             If MonthDifferenceBetweenFirstAndLastDrawings > 0 Then
                 For DrawingsAdded As Integer = 0 To (MonthDifferenceBetweenFirstAndLastDrawings - 1)
                     ReadNumbers = CDate(Strings.Right(lstHiddenListBox.Items(DrawingsAdded), 10))
-                    If FirstDrawingOfPickedRangeDate <> ReadNumbers Then
+                    If ReadNumbers > FirstDrawingOfPickedRangeDate Then
                         lstDatesNeeded.Items.Add(lstHiddenListBox.Items(DrawingsAdded))
                     End If
                 Next
@@ -761,6 +761,8 @@ Public Class frmLiveDrawingsUpdater
     ''' matching form loads.
     ''' </summary>
     Private Sub ShowCheckNumbersForm()
+        ' The matching form is made on the UI thread, as Mono's X11 driver needs; this form is closed by then.
+        If FormMain.InvokeRequired Then FormMain.Invoke(New MethodInvoker(AddressOf ShowCheckNumbersForm)) : Exit Sub
 
         ShowFormMatchingNumbers()
 
@@ -1083,6 +1085,8 @@ Public Class frmLiveDrawingsUpdater
         Dim ConcatenationStart As Integer
 
         Dim NumberOfReads As Integer = lstDatesNeeded.Items.Count
+        ' Rows of an earlier check are not kept, so a refresh compares only what was just read.
+        lstHiddenListBox.Items.Clear()
         lstHiddenListBox.BeginUpdate()
         Dim ConvertMonthToNumber, MegaBallNumber, CurrentString As String
 
@@ -1150,6 +1154,8 @@ Public Class frmLiveDrawingsUpdater
             ' Progress runs from 0 to the number of lines, one step per installed drawing.
             ProgressBar1.Maximum = Total
             ProgressBar1.Minimum = 0
+            ' A second install in the same window starts the bar from the beginning again.
+            ProgressBar1.Value = 0
             ProgressBar1.Visible = True
             btnInstallNewNumbers.Enabled = False
             HideRefreshButtons()

@@ -19,6 +19,8 @@ Public Class frmUpdateProgress
 #Region "Automatically Check for Updates to Program"
 
     Private Sub AutomaticallyCheckForProgramUpdates()
+        ' Mono's X11 driver hangs when controls are changed off the UI thread: the check runs there.
+        If FormMain.InvokeRequired Then FormMain.Invoke(New MethodInvoker(AddressOf AutomaticallyCheckForProgramUpdates)) : Exit Sub
 
         btnClose.Enabled = False
         HideButtins()
@@ -125,7 +127,7 @@ Public Class frmUpdateProgress
         FirstName = GetSetting("The Lottery Picker", "User Settings", "First Name", "")
 
         'Get the date of the last message.
-        LastMessageDate = CDate(GetSetting("The Lottery Picker", "Program Settings", "LastMessageDate", ""))
+        LastMessageDate = CDate(GetSetting("The Lottery Picker", "Program Settings", "LastMessageDate", Date.MinValue.ToString("d")))
 
         CheckForNewUserMessage = 0
         'Get the new User Message next.

@@ -48,6 +48,7 @@ Public Class ProgramDriver
             Directory.CreateDirectory(Path.GetDirectoryName(Copy))
             File.Copy(Shipped, Copy, True)
         Next
+        If Directory.Exists(PublishedFolder) Then Directory.Delete(PublishedFolder, True)
         Try
             DeleteSetting("The Lottery Picker")
         Catch ex As ArgumentException
@@ -321,6 +322,48 @@ Public Class ProgramDriver
         ToText.WaitForExit()
         Return Text
     End Function
+
+    ''' <summary>
+    ''' The folder the stand-in web server publishes from (a host's files under its name).
+    ''' </summary>
+    Public Shared ReadOnly PublishedFolder As String = Path.Combine(ProgramFolder & "-published")
+    Private Shared Server As Process
+
+    ''' <summary>
+    ''' Starts the stand-in lottery and update server that the program reaches as its proxy.
+    ''' </summary>
+    Public Shared Sub StartServer()
+        StopServer()
+        Server = Process.Start(New ProcessStartInfo("python3", """" & Environment.GetEnvironmentVariable("LOTTERY_SERVER") & """ --port 8411 --folder """ & PublishedFolder & """") With {.UseShellExecute = False})
+        Dim Limit As Date = Now.AddSeconds(20)
+        Do
+            Try
+                Using Probe As New Net.Sockets.TcpClient("127.0.0.1", 8411)
+                End Using
+                Exit Do
+            Catch ex As Net.Sockets.SocketException
+                If Now > Limit Then Throw
+                Thread.Sleep(200)
+            End Try
+        Loop
+    End Sub
+
+    Public Shared Sub StopServer()
+        If Server IsNot Nothing AndAlso Not Server.HasExited Then
+            Server.Kill()
+            Server.WaitForExit()
+        End If
+        Server = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Publishes a file on the stand-in server, as http://Host/UrlPath.
+    ''' </summary>
+    Public Shared Sub Publish(ByVal Host As String, ByVal UrlPath As String, ByVal ParamArray Lines() As String)
+        Dim Target As String = Path.Combine(PublishedFolder, Host, UrlPath)
+        Directory.CreateDirectory(Path.GetDirectoryName(Target))
+        File.WriteAllText(Target, String.Join(vbCrLf, Lines) & vbCrLf)
+    End Sub
 
     Public ReadOnly Property Ended As Boolean
         Get
