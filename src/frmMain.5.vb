@@ -146,6 +146,8 @@ Partial Public Class frmMain
         Else
             Me.MenuHelpRegister.Visible = False
         End If
+        ' While unregistered the "Enter Serial Number" link flashes; frmRegister stops it.
+        Timer1.Enabled = TrialPeriodRunning Or ProgramDisabled
 
         Me.DisplayDate.Text = Today.ToShortDateString
 

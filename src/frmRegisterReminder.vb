@@ -55,10 +55,12 @@ Public Class frmRegisterReminder
         End Try
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        ' When MainFormClosing is True, the whole application ends instead of only this dialog,
-        ' and the Dispose below is skipped.
+        ' When MainFormClosing is True, the main form's Closing handler that opened this dialog
+        ' ends the whole application once it closes (under Mono an Application.Exit made here,
+        ' inside the dialog, would leave the main message loop running), and the Dispose below
+        ' is skipped.
         If MainFormClosing = True Then
-            Application.Exit()
+            Me.Close()
             Exit Sub
         End If
         ' Disposes the form directly, so this instance cannot be shown again afterwards.

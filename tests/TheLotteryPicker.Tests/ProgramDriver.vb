@@ -102,6 +102,11 @@ Public Class ProgramDriver
     Public Shared Function Start() As ProgramDriver
         If GetSetting("The Lottery Picker", "Preferences", "AutoGetPBDrawings", "") = "" Then Setting("Preferences", "AutoGetPBDrawings", "False")
         If GetSetting("The Lottery Picker", "Preferences", "AutoGetMMDrawings", "") = "" Then Setting("Preferences", "AutoGetMMDrawings", "False")
+        ' Every start is a new process to the program: Module1 begins from its declared values.
+        For Each ModuleField As FieldInfo In GetType(Module1).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If Not ModuleField.IsLiteral AndAlso Not ModuleField.IsInitOnly Then ModuleField.SetValue(Nothing, Nothing)
+        Next
+        GetType(Module1).TypeInitializer.Invoke(Nothing, Nothing)
         Dim Driver As New ProgramDriver
         Driver.UiThread = New Thread(Sub()
                                          Try
