@@ -578,12 +578,12 @@ Partial Public Class frmPrint
 
     ''' <summary>
     ''' Same page flow for slips whose main numbers run down each column from the top. Every game
-    ''' and state stacks plays top-down here, and the play count is a local, so this routine leaves
-    ''' the NumberOfRounds field unchanged.
+    ''' and state stacks plays top-down here, and the play count goes into the NumberOfRounds field
+    ''' that the page handlers read.
     ''' </summary>
     Public Function Common_MM_PrintingRoutine(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
 
-        Dim NumberOfRounds As Integer = 0
+        NumberOfRounds = 0
         Dim ShiftFromTopOfPage As Double
 
         Dim aOffSetHVfromTopOfPaperArray(0 To 2) As Double

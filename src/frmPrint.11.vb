@@ -90,6 +90,7 @@ Partial Public Class frmPrint
             '
             ' -
             slipIterator = slipIterator + 1
+            NumberOfRounds = slipIterator
             '
             '
             '
@@ -517,6 +518,7 @@ Partial Public Class frmPrint
             '
             ' -
             slipIterator = slipIterator + 1
+            NumberOfRounds = slipIterator
             '
             '
             '
@@ -843,6 +845,7 @@ Partial Public Class frmPrint
             '
             ' -
             slipIterator = slipIterator + 1
+            NumberOfRounds = slipIterator
             '
             '
             '

@@ -322,6 +322,14 @@ Partial Public Class frmPrint
     End Function
 
     ''' <summary>
+    ''' Rows on one play slip: Massachusetts slips hold three, the other states' five.
+    ''' </summary>
+    Public Function RowsPerSlip() As Integer
+        If Strings.Left(gCurrentState, 2) = "MA" Then Return 3
+        Return 5
+    End Function
+
+    ''' <summary>
     ''' Sizes aAllKeeperNumbers to the number of checked items and restarts ArrayCount at 0; with
     ''' nothing checked the array gets zero length. Reprints keep both, so the earlier keepers print
     ''' again.

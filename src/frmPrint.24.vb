@@ -173,9 +173,9 @@ Partial Public Class frmPrint
             '-----------------------------------------------------------------------------
         Else
 
-            ' Only a round count of 5 repeats the box mark on pages before the last; the branch at
-            ' the bottom prints just the slip number.
-            If NumberOfRounds = 5 Then
+            ' Only a full slip (3 rounds) repeats the box mark on pages before the last; the branch
+            ' at the bottom prints just the slip number.
+            If NumberOfRounds = RowsPerSlip() Then
 
                 'ADVANCED SLIP CONTINUES
                 ev.HasMorePages = True

@@ -10,7 +10,7 @@ Partial Public Class frmPrint
 
     ''' <summary>
     ''' Recounts the checked picks on every selection change, skipping items with empty text so
-    ''' blank rows add nothing. Play slips hold five picks each, so 12 checked picks give 12 / 5 =
+    ''' blank rows add nothing. Play slips hold five picks each (three in MA), so 12 checked picks give 12 / 5 =
     ''' 2.4, which Ceiling raises to 3 slips. WhatToCalculate then reprices using the new selection.
     ''' </summary>
     Private Sub ChkLstKeepers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkLstKeepers.SelectedIndexChanged
@@ -42,7 +42,7 @@ Partial Public Class frmPrint
 
         ' The count is rounded up so a partly filled last slip still counts as a whole slip, and
         ' an empty selection shows 0.
-        lblPlaySlips.Text = System.Math.Ceiling(intCounter / 5)
+        lblPlaySlips.Text = System.Math.Ceiling(intCounter / RowsPerSlip())
 
         WhatToCalculate()
 
@@ -115,6 +115,8 @@ Partial Public Class frmPrint
             'If it is not loading then it happens only when State is changed.
             'So we Call CallSetUpState to change the Titles etc. on The ListBox and Radio Buttons etc.
             CallSetUpState(gCurrentState)
+            ' The number of slips follows the state: MA slips hold three rows.
+            ChkLstKeepers_SelectedIndexChanged(sender, e)
         End If
 
     End Sub
@@ -371,7 +373,7 @@ Partial Public Class frmPrint
             btnClearAll.Text = "UnCheck All"
             ' Here the slip count comes from the total item count, blank items included. For
             ' example, 23 items give Ceiling(23 / 5) = 5 slips.
-            lblPlaySlips.Text = System.Math.Ceiling(ChkLstKeepers.Items.Count / 5)
+            lblPlaySlips.Text = System.Math.Ceiling(ChkLstKeepers.Items.Count / RowsPerSlip())
         End If
 
 
@@ -442,7 +444,7 @@ Partial Public Class frmPrint
         lblPlaySlipNum = 1
         intTotalNumbersOrdered = 0
         RTB_RePrintList.Text = "" ' this clears the textbox listing the play slips
-        ' aNumbersToReprint holds the picks in print order, five per slip, so pick k (from 0)
+        ' aNumbersToReprint holds the picks in print order, five per slip (three in MA), so pick k (from 0)
         ' belongs to slip k \ 5 + 1.
         intValueOfControlIndex = aNumbersToReprint.GetUpperBound(0)
         intTotalNumbersOrdered = Math.Ceiling(intValueOfControlIndex / 5)
@@ -471,8 +473,8 @@ Partial Public Class frmPrint
             RTB_RePrintList.AppendText("Slip " & lblPlaySlipNum & vbNewLine)
             lblPlaySlipNum = lblPlaySlipNum + 1
             RTB_RePrintList.SelectionColor = Color.Black
-            For x = 1 To 5
-                If x = 5 Then
+            For x = 1 To RowsPerSlip()
+                If x = RowsPerSlip() Then
                     RTB_RePrintList.AppendText(aNumbersToReprint(i) & vbNewLine & vbNewLine)
                 Else
                     RTB_RePrintList.AppendText(aNumbersToReprint(i) & vbNewLine)
@@ -669,9 +671,9 @@ Partial Public Class frmPrint
                     If arrLength = 1 Then
                         remainder = 0
                     Else
-                        remainder = (arrLength * 5) - 5
+                        remainder = (arrLength * RowsPerSlip()) - RowsPerSlip()
                     End If
-                    For i = remainder To remainder + 4
+                    For i = remainder To remainder + RowsPerSlip() - 1
                         intTotal = aNumbersToReprint.GetLength(0)
                         ' A last slip with fewer than five picks stops the copy at the end of
                         ' aNumbersToReprint.

@@ -89,7 +89,7 @@ Partial Public Class frmPrint
         Next
         'Set Labels for number of sets and total number of putting ticket
         lblTotalSelected.Text = CStr(intCounter) & " Selected"
-        lblPlaySlips.Text = CStr(Math.Ceiling(intCounter / 5))
+        lblPlaySlips.Text = CStr(Math.Ceiling(intCounter / RowsPerSlip()))
     End Function
     ''' <summary>
     ''' Puts the multi-draw panel back to a bare starting layout: all draw buttons hidden, the group

@@ -181,12 +181,7 @@ Public Class MainWindowTests
 
             Dim Since As Date = Now
             Program.Post(Sub() Main.mnuFilePrintKeepers.PerformClick())
-            Dim Dialog As Form = Nothing
-            Program.WaitUntil(Function()
-                                  Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                                  Return Dialog IsNot Nothing
-                              End Function, "the print dialog")
-            Program.Run(Sub() Dialog.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
+            Program.AnswerPrintDialog()
             Dim Printout = Program.WaitForPrintout(Since)
             Assert.Contains("01 02 03 04 05 06", Printout)
             Assert.Contains("11 12 13 14 15 16", Printout)

@@ -313,6 +313,18 @@ Public Class ProgramDriver
     End Function
 
     ''' <summary>
+    ''' Waits for the print dialog and says OK to it (the default printer, the PDF queue).
+    ''' </summary>
+    Public Sub AnswerPrintDialog()
+        Dim Dialog As Form = Nothing
+        WaitUntil(Function()
+                      Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                      Return Dialog IsNot Nothing
+                  End Function, "the print dialog")
+        Run(Sub() Dialog.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
+    End Sub
+
+    ''' <summary>
     ''' Waits for the PDF printer to write a file newer than Since and returns its text.
     ''' </summary>
     Public Function WaitForPrintout(ByVal Since As Date) As String
