@@ -969,7 +969,7 @@ Partial Public Class frmSettings
     ''' This handler takes no action; clicks on the page itself change nothing, while its controls
     ''' use the handlers above.
     ''' </summary>
-    Private Sub TPagePrinterSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPagePrinterSettings.Click
+    Private Sub TPagePrinterSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPagePrinterSettings.Click, TabPage1.Click
     End Sub
 
     'Show or hide encryption tab
@@ -978,16 +978,12 @@ Partial Public Class frmSettings
         ' Keystrokes on the tab control build up in KeysToOpen, and the whole buffer is compared
         ' with these three words. For letter keys, KeyValue is the code of the upper-case letter
         ' whatever the Shift state, so typing o-p-e-n-i-t builds "OPENIT". A stray key typed first
-        ' keeps the buffer from ever matching until Escape clears it. While
-        ' SecretSettingWindowOpen is set, the handler ignores keystrokes entirely and the buffer
-        ' stops growing.
+        ' keeps the buffer from ever matching until Escape clears it. CLOSEIT hides the panel that
+        ' OPENIT showed and clears SecretSettingWindowOpen.
         Dim ClearKeysToOpen As String = "CLEARIT"
         Dim ShowKeysToOpen As String = "OPENIT"
         Dim CloseKeysToOpen As String = "CLOSEIT"
 
-        'Check if secret settings window is already open
-        If SecretSettingWindowOpen Then
-        Else
             'If user hit 'esc' key then erase all keystrokes
             If e.KeyValue = Keys.Escape Then
                 ' Escape is the only key that resets the buffer without completing a word.
@@ -999,7 +995,7 @@ Partial Public Class frmSettings
                 KeysToOpen = KeysToOpen & Convert.ToChar(e.KeyValue)
 
                 '"OPENIT" was entered
-                If KeysToOpen = ShowKeysToOpen OrElse SecretSettingWindowOpen = True Then
+                If KeysToOpen = ShowKeysToOpen Then
                     'Hide array box
                     pnlArrorBox.Visible = False
 
@@ -1012,9 +1008,8 @@ Partial Public Class frmSettings
                     KeysToOpen = ""
 
                 ElseIf KeysToOpen = CloseKeysToOpen Then
-                    ' This branch is reached only while the flag is false, and it leaves
-                    ' SecretSettingWindowOpen unchanged.
                     HideSecretSettings()
+                    SecretSettingWindowOpen = False
                     ' The buffer is cleared so another word can be typed straight away.
                     KeysToOpen = ""
 
@@ -1032,8 +1027,143 @@ Partial Public Class frmSettings
 
                 End If
             End If
-        End If
     End Sub
 
+#Region " Printer Setup Tab: the other Edit/Save buttons "
+
+    ''' <summary>
+    ''' The Edit/Save cycle of btnWB_BlockSize_Click for the buttons below: the first click unlocks
+    ''' the button's boxes; the second validates them, writes each under its key in the current
+    ''' state's section of PrintSet.ini (or the given section), reloads the printer globals from the
+    ''' file and locks the boxes again.
+    ''' </summary>
+    Private Sub EditOrSavePrinterSettings(ByVal EditButton As Button, ByVal Boxes() As TextBox, ByVal KeyNames() As String, Optional ByVal Section As String = "")
+        If EditButton.Text <> "Save" AndAlso Not OnlyOneEditButtonSelected(EditButton) Then
+            ErrorProvider2.SetError(EditButton, "Save these changes first.")
+            Exit Sub
+        End If
+        ClearAllErrorMessagesOnPrintSettingTab()
+        btnPrintDefault.Enabled = False
+        ' One box fills all three slots of the helpers, two boxes repeat the second.
+        Dim SecondBox As TextBox = Boxes(Math.Min(1, Boxes.Length - 1))
+        If EditButton.Text = "Edit" Then
+            EnableButtonAndTextboxes(EditButton, Boxes(0), SecondBox, Boxes(Boxes.Length - 1))
+            Exit Sub
+        End If
+        If Not UserEnteredPrinterSettingsAreGOOD(EditButton) Then Exit Sub
+        btnPrintDefault.Enabled = True
+        If Section = "" Then Section = Strings.Left(gCurrentState, 2)
+        For Index As Integer = 0 To Boxes.Length - 1
+            INIWrite(Printer_INI_File, Section, KeyNames(Index), Boxes(Index).Text)
+        Next
+        GetUserPrinterSettingsFromRegistry(gCurrentState)
+        DisableButtonAndTextboxes(EditButton, Boxes(0), SecondBox, Boxes(Boxes.Length - 1))
+        ShowYellowConfirmationLabel("Settings Saved!")
+    End Sub
+
+    Private Sub btnWB_Alignment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWB_Alignment.Click
+        EditOrSavePrinterSettings(btnWB_Alignment, {txtWB_H_Align, txtWB_V_Align}, {"WB_H_Align", "WB_V_Align"})
+    End Sub
+    Private Sub btnWB_Spacing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWB_Spacing.Click
+        EditOrSavePrinterSettings(btnWB_Spacing, {txtWB_H_Space, txtWB_V_Space}, {"WB_H_Space", "WB_V_Space"})
+    End Sub
+    Private Sub btnMB_Alignment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMB_Alignment.Click
+        EditOrSavePrinterSettings(btnMB_Alignment, {txtMB_H_Align, txtMB_V_Align}, {"MB_H_Align", "MB_V_Align"})
+    End Sub
+    Private Sub btnPrintMulityPlayAdjust_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintMulityPlayAdjust.Click
+        EditOrSavePrinterSettings(btnPrintMulityPlayAdjust, {txtMultiPlay_H_Adjust, txtMultiPlay_V_Adjust, txtMulityPlay_V_Space}, {"MultiPlay_H_Align", "MultiPlay_V_Align", "MultiPlay_V_Space"})
+    End Sub
+    Private Sub btnPrintMulityPlaySpacing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintMulityPlaySpacing.Click
+        EditOrSavePrinterSettings(btnPrintMulityPlaySpacing, {txtMulityPlay_H_Space, txtMulityPlay_V_Space}, {"MultiPlay_H_Space", "MultiPlay_V_Space"})
+    End Sub
+    Private Sub btnPrintPowerPlayAdjust_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintPowerPlayAdjust.Click
+        EditOrSavePrinterSettings(btnPrintPowerPlayAdjust, {txtPP_H_Adjust, txtPP_V_Adjust}, {"PP_H_Adjustment", "PP_V_Adjustment"})
+    End Sub
+    Private Sub btnSectionSpace_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSectionSpace.Click
+        EditOrSavePrinterSettings(btnSectionSpace, {txtSectionSpace}, {"SectionSpace"})
+    End Sub
+    Private Sub btnPrintPayoutChoices_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintPayoutChoices.Click
+        EditOrSavePrinterSettings(btnPrintPayoutChoices, {txtPayChoice_H_Align, txtPayChoice_V_Align, txtPayChoice_H_Space}, {"PayChoice_H_Align", "PayChoice_V_Align", "PayChoice_H_Space"})
+    End Sub
+    ''' <summary>
+    ''' The slip number position is shared by every state, in its own section.
+    ''' </summary>
+    Private Sub btntxtSlipNumbersAlign_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btntxtSlipNumbersAlign.Click
+        EditOrSavePrinterSettings(btntxtSlipNumbersAlign, {txtSlipNumbers_H_Align, txtSlipNumbers_V_Align}, {"H_Align", "V_Align"}, "SlipNumberAlign")
+    End Sub
+
+    ''' <summary>
+    ''' As on the alignment tab, Enter saves through the button that owns the box.
+    ''' </summary>
+    Private Sub txtPayChoice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayChoice_H_Align.TextChanged, txtPayChoice_V_Align.TextChanged, txtPayChoice_H_Space.TextChanged
+        AcceptButton = btnPrintPayoutChoices
+    End Sub
+    Private Sub txtSlipNumbers_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSlipNumbers_H_Align.TextChanged, txtSlipNumbers_V_Align.TextChanged
+        AcceptButton = btntxtSlipNumbersAlign
+    End Sub
+
+    ''' <summary>
+    ''' Clicking into a box on the printer tab selects its whole contents, as on the alignment tab.
+    ''' </summary>
+    Private Sub PrinterTabTextBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWB_BlockHeight.Click, txtWB_BlockWidth.Click, txtWB_H_Align.Click, txtWB_V_Align.Click, txtWB_H_Space.Click, txtWB_V_Space.Click, _
+        txtMB_BlockHeight.Click, txtMB_BlockWidth.Click, txtMB_H_Align.Click, txtMB_V_Align.Click, txtMB_H_Space.Click, txtMB_V_Space.Click, _
+        txtMultiPlay_H_Adjust.Click, txtMultiPlay_V_Adjust.Click, txtMulityPlay_H_Space.Click, txtMulityPlay_V_Space.Click, txtPP_H_Adjust.Click, txtPP_V_Adjust.Click, txtSectionSpace.Click, _
+        txtPayChoice_H_Align.Click, txtPayChoice_V_Align.Click, txtPayChoice_H_Space.Click, txtSlipNumbers_V_Align.Click, txtStateToAddToInI_FileForPrinterSettings.Click
+        HighlightContentsOfTextBox(CType(sender, TextBox))
+    End Sub
+    Private Sub lblPayChoice_H_Space_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPayChoice_H_Space.Click
+        HighlightContentsOfTextBox(txtPayChoice_H_Space)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the state's [XX-Defaults] section into the globals and writes them back as its user
+    ''' settings.
+    ''' </summary>
+    Private Sub btnPrintDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintDefault.Click
+        If Not OnlyOneEditButtonSelected(btnPrintDefault) Then Exit Sub
+        GetDefaultPrinterSettingsFromRegistry(Strings.Left(gCurrentState, 2))
+        ChangeAllPrinterSettingsInRegistryToDefaultValuesFromGlobalVariables(Strings.Left(gCurrentState, 2))
+        LoadGlobalPrinterVariablesIntoTextBoxesOnPrintTab()
+        ShowYellowConfirmationLabel("Settings Reset to Default!")
+    End Sub
+
+    ''' <summary>
+    ''' Export keeps a copy of PrintSet.ini beside it, which a program update does not replace;
+    ''' Import puts that copy back and reloads the current state's settings from it.
+    ''' </summary>
+    Private Sub btnSavePrinterSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSavePrinterSettings.Click
+        File.Copy(Printer_INI_File, Printer_INI_File & ".bak", True)
+        ShowYellowConfirmationLabel("Settings Saved!")
+    End Sub
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Not File.Exists(Printer_INI_File & ".bak") Then
+            MsgBox("There are no saved Printer settings to restore.", MsgBoxStyle.Exclamation, "The Lottery Picker 2007")
+            Exit Sub
+        End If
+        File.Copy(Printer_INI_File & ".bak", Printer_INI_File, True)
+        GetPrinterAlignment()
+        ShowYellowConfirmationLabel("Settings Restored!")
+    End Sub
+
+    ''' <summary>
+    ''' The hidden panel (OPENIT) writes the current settings as the sections of the state typed in
+    ''' the box, its user settings and its defaults.
+    ''' </summary>
+    Private Sub txtStateToAddToInI_FileForPrinterSettings_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStateToAddToInI_FileForPrinterSettings.TextChanged
+        btnInI.Text = "OverWrite the setting for """ & UCase(txtStateToAddToInI_FileForPrinterSettings.Text) & """ with the current settings for """ & Strings.Left(gCurrentState, 2) & """."
+        AcceptButton = btnInI
+    End Sub
+    Private Sub btnInI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInI.Click
+        Dim NewState As String = UCase(Trim(txtStateToAddToInI_FileForPrinterSettings.Text))
+        If Not NewState Like "[A-Z][A-Z]" Then
+            ErrorProvider2.SetError(txtStateToAddToInI_FileForPrinterSettings, "Two letters")
+            MsgBox("Enter the two letters of the State.", MsgBoxStyle.Exclamation, "The Lottery Picker 2007")
+            Exit Sub
+        End If
+        CreateOrAddToThePrinter_INI_SettingsFile(NewState)
+        ShowYellowConfirmationLabel("Settings Saved!")
+    End Sub
+
+#End Region
 
 End Class

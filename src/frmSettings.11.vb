@@ -414,4 +414,147 @@ Partial Public Class frmSettings
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
 
     End Sub
+
+#Region " Program Settings, Payoffs and Sounds tabs "
+
+    ''' <summary>
+    ''' Each choice takes effect at once and is saved under the key that RegistrySettings reads at
+    ''' the next start.
+    ''' </summary>
+    Private Sub ChkAutolaunch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAutolaunch.Click
+        AutoLaunchBrowser = ChkAutolaunch.Checked
+        SaveSetting("The Lottery Picker", "Program Settings", "AutoLaunchBrowser", CStr(AutoLaunchBrowser))
+    End Sub
+    Private Sub chkUpdates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUpdates.Click
+        gAutoCheckForUpdates = chkUpdates.Checked
+        SaveSetting("The Lottery Picker", "Preferences", "AutoCheckUpdates", CStr(gAutoCheckForUpdates))
+    End Sub
+    Private Sub chkPBNewDrawingsUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPBNewDrawingsUpdate.Click
+        gAutoGetPBDrawings = chkPBNewDrawingsUpdate.Checked
+        SaveSetting("The Lottery Picker", "Preferences", "AutoGetPBDrawings", CStr(gAutoGetPBDrawings))
+    End Sub
+    Private Sub chkMMNewDrawingsUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkMMNewDrawingsUpdate.Click
+        gAutoGetMMDrawings = chkMMNewDrawingsUpdate.Checked
+        SaveSetting("The Lottery Picker", "Preferences", "AutoGetMMDrawings", CStr(gAutoGetMMDrawings))
+    End Sub
+    Private Sub chkKeepOnTop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkKeepOnTop.Click
+        SetFrmMainTopMost("CheckBox")
+    End Sub
+    ''' <summary>
+    ''' The alternate Powerball link is used by the drawing download for as long as the box is checked.
+    ''' </summary>
+    Private Sub chkUsePowerfallURLToGetDrawings_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUsePowerfallURLToGetDrawings.CheckedChanged
+        If chkUsePowerfallURLToGetDrawings.Checked Then
+            gDefaultAutoNumberDownloadURL = gPB_Drawings_URL_OnBraraVioDotCom
+        Else
+            gDefaultAutoNumberDownloadURL = ""
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' "Edit URL" unlocks the lottery web address of the current game; "Save URL" stores it.
+    ''' </summary>
+    Private Sub btnSaveURL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveURL.Click
+        If txtURL.Enabled = False Then
+            txtURL.Enabled = True
+            btnSaveURL.Text = "Save URL"
+            txtURL.Focus()
+            txtURL.SelectionStart = 0
+            txtURL.SelectionLength = Len(txtURL.Text)
+            Exit Sub
+        End If
+        If TextBoxIsEmpty(txtURL.Text) Then
+            MsgBox("Please enter the URL of the Lottery web site.", MsgBoxStyle.Exclamation, "The Lottery Picker 2007")
+            Exit Sub
+        End If
+        Select Case gGAME
+            Case "PB"
+                DefaultURL = Trim(txtURL.Text)
+                SaveSetting("The Lottery Picker", "Program Settings", "DefaultURL", DefaultURL)
+            Case "MM"
+                DefaultURLMM = Trim(txtURL.Text)
+                SaveSetting("The Lottery Picker", "Program Settings", "DefaultURLMM", DefaultURLMM)
+        End Select
+        txtURL.Enabled = False
+        btnSaveURL.Text = "Edit URL"
+        btnSaveURL.BackColor = SystemColors.Control
+    End Sub
+
+    ''' <summary>
+    ''' The payouts of the current game: Edit unlocks the boxes, Save checks and stores them, Cancel
+    ''' puts the stored ones back and Default stores the game's default payouts.
+    ''' </summary>
+    Private Sub btnEditPayoffs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditPayoffs.Click
+        EnableTextBoxesOnTabThree()
+        MakeVisible_Save_Cancel_Defaults()
+        TB(0).Focus()
+    End Sub
+    Private Sub btnSavePayoffs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSavePayoffs.Click
+        For Index As Integer = 0 To 8
+            If TextBoxIsEmpty(TB(Index).Text) OrElse IsNonIntegerCharacters(TB(Index).Text, "Tab3") Then
+                ShowErrorAndReset(Index, "Numbers only", "Only numbers 0 - 9 and commas can be entered as a payout.")
+                Exit Sub
+            End If
+        Next
+        SaveNewWinningDefaultsToRegistryAndGlobalVariablesForTabThree()
+        DisableTextBoxesOnTabThree()
+        Hide_Save_Cancel_Defaults()
+        MsgBox("New Values Saved!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "New Values Saved")
+    End Sub
+    Private Sub btnCancelPayoffs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelPayoffs.Click
+        LoadWinningValuesFromGlobalVariablesIntoTextBoxesForTabThree()
+        For Index As Integer = 0 To 8
+            TurnOffErrorFlasherForTab3(Index)
+        Next
+        DisableTextBoxesOnTabThree()
+        Hide_Save_Cancel_Defaults()
+    End Sub
+    Private Sub btnDefaults_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDefaults.Click
+        SetDefaultMoneyPaymentsForLottery()
+        SetGlobalVariablesForDefaultMoneyPaymentsForLottery()
+        btnCancelPayoffs_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The sound chosen for a winning match is used at once and kept for the next start; the
+    ''' button plays it.
+    ''' </summary>
+    Private Sub cboSoundForMatch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSoundForMatch.SelectedIndexChanged
+        MatchingFormDefaultSound = cboSoundForMatch.Text
+        SaveSetting("The Lottery Picker", "Preferences", "Default Winning Sound", MatchingFormDefaultSound)
+    End Sub
+    Private Sub btnChecksound_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnChecksound.Click
+        CallBeeper()
+    End Sub
+
+    ''' <summary>
+    ''' The help buttons open the settings help page, the printer tab's the print help page.
+    ''' </summary>
+    Private Sub btnHelpTab_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelpTab1.Click, btnHelpTab2.Click, btnHelpTab3.Click, btnPrintHelp.Click
+        Dim HelpPage As String = "\Lottery Help\Pages_Settings\Settings_Home.htm"
+        If sender Is btnPrintHelp Then HelpPage = "\Lottery Help\Pages_Print\Print_Home.htm"
+        Try
+            Process.Start("IExplore.exe", ProgramPath & HelpPage)
+        Catch ex As Exception
+            MsgBox("Error opening help files..." & ControlChars.CrLf & ControlChars.CrLf & "This program uses your web browser to display the help files and thus must be granted permission to use the browser." & ControlChars.CrLf & ControlChars.CrLf & "Check your firewall settings, Restart this program, and try again." & ControlChars.CrLf & "ERROR NUMBER = H454VSV45", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "The Lottery Picker 2007" & "Unable to open web browser")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Every tab's Close button closes the window, which stays open while a change is unsaved.
+    ''' </summary>
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click, btnClose2.Click, Button1.Click, btnPrintClose.Click
+        Me.Close()
+    End Sub
+    Private Sub frmSettings_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If NeedToSaveUnsavedChangesBecoreClosing() Then
+            e.Cancel = True
+            Exit Sub
+        End If
+        ' The next opening from the main window starts on the first tab again.
+        CallingFormIsPrintForm = False
+    End Sub
+
+#End Region
+
 End Class

@@ -340,11 +340,11 @@ Partial Public Class frmSettings
 
     ''' <summary>
     ''' Returns True when no edit button shows the caption "Save", and False when one does, after
-    ''' switching to the printer tab and asking the user to save first. ButtonName is ByRef and is
-    ''' overwritten with the first open button found; its incoming value is never read, so the
-    ''' caller's own button also counts as open if its caption already reads "Save".
+    ''' switching to the printer tab and asking the user to save first. ButtonName is ByVal, so the
+    ''' caller's button field is left alone; the caller's own button also counts as open if its
+    ''' caption already reads "Save".
     ''' </summary>
-    Function OnlyOneEditButtonSelected(ByRef ButtonName As Button) As Boolean
+    Function OnlyOneEditButtonSelected(ByVal ButtonName As Button) As Boolean
 
         'This function returns false if another edit button is associated with Save already pressed on text box 
         OnlyOneEditButtonSelected = True

@@ -203,17 +203,17 @@ End Function
 				FivePaymentMM = TB(7).Text
 				FiveAndMegaBallPayment = TB(8).Text
 				
-				' The Mega Ball values are written under the same key names as the Powerball
-				' branch, so these keys hold the payouts of whichever game was saved last.
-				SaveSetting("The Lottery Picker", "Program Settings", "PowerballPayment", MegaBallPayment)
-				SaveSetting("The Lottery Picker", "Program Settings", "OneAndPowerballPayment", OneAndMegaBallPayment)
-				SaveSetting("The Lottery Picker", "Program Settings", "TwoAndPowerballPayment", TwoAndMegaBallPayment)
-				SaveSetting("The Lottery Picker", "Program Settings", "ThreePayment", ThreePaymentMM)
-				SaveSetting("The Lottery Picker", "Program Settings", "ThreeAndPowerballPayment", ThreeAndMegaBallPayment)
-				SaveSetting("The Lottery Picker", "Program Settings", "FourPayment", FourPaymentMM)
-				SaveSetting("The Lottery Picker", "Program Settings", "FourAndPowerballPayment", FourAndMegaBallPayment)
-				SaveSetting("The Lottery Picker", "Program Settings", "FivePayment", FivePaymentMM)
-				SaveSetting("The Lottery Picker", "Program Settings", "FiveAndPowerballPayment", FiveAndMegaBallPayment)
+				' The Mega Ball values are written under the Mega Millions key names that
+				' SetGlobalVariablesForDefaultMoneyPaymentsForLottery reads back.
+				SaveSetting("The Lottery Picker", "Program Settings", "MegaBallPayment", MegaBallPayment)
+				SaveSetting("The Lottery Picker", "Program Settings", "OneAndMegaBallPayment", OneAndMegaBallPayment)
+				SaveSetting("The Lottery Picker", "Program Settings", "TwoAndMegaBallPayment", TwoAndMegaBallPayment)
+				SaveSetting("The Lottery Picker", "Program Settings", "ThreePaymentMM", ThreePaymentMM)
+				SaveSetting("The Lottery Picker", "Program Settings", "ThreeAndMegaBallPayment", ThreeAndMegaBallPayment)
+				SaveSetting("The Lottery Picker", "Program Settings", "FourPaymentMM", FourPaymentMM)
+				SaveSetting("The Lottery Picker", "Program Settings", "FourAndMegaBallPayment", FourAndMegaBallPayment)
+				SaveSetting("The Lottery Picker", "Program Settings", "FivePaymentMM", FivePaymentMM)
+				SaveSetting("The Lottery Picker", "Program Settings", "FiveAndMegaBallPayment", FiveAndMegaBallPayment)
 				
 		End Select
 		
@@ -694,7 +694,7 @@ End Function
 	''' Reacts only while Edit has unlocked the box, so text set while the box is disabled does not
 	''' show Save or recolor the boxes. A fresh edit clears the old error icon.
 	''' </summary>
-	Private Sub txtMaxi5LotteryNumbers_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaxi5LotteryNumbers.TextChanged
+	Private Sub txtMaxi5LotteryNumbers_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaxi5LotteryNumbers.TextChanged, txtMaxPowerball.TextChanged
 		If txtMaxi5LotteryNumbers.Enabled = True Then
 			ErrorProvider2.SetError(txtMaxi5LotteryNumbers, "")
 			btnSave.Visible = True
