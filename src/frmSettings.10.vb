@@ -1141,6 +1141,7 @@ Partial Public Class frmSettings
             Exit Sub
         End If
         File.Copy(Printer_INI_File & ".bak", Printer_INI_File, True)
+        GetUserPrinterSettingsFromRegistry(gCurrentState)
         GetPrinterAlignment()
         ShowYellowConfirmationLabel("Settings Restored!")
     End Sub

@@ -164,9 +164,11 @@ Public Class MainWindowTests
             Program.Post(Sub() ProgramDriver.Handler(Main, "mnuDeleteAllFilesRow_Click"))
             Program.AnswerMessage("Yes")
             ' The history may now be out of date: its notice is closed before the row is saved.
-            Dim Notice = Program.FindForm(Of frmDB_OutOfDateMessage)()
-            If Notice IsNot Nothing Then Program.Run(Sub() Notice.Close())
-            Program.WaitUntil(Function() File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm"))(0).StartsWith("01,02,03,04,05,06,3,"), "the saved history")
+            Program.WaitUntil(Function()
+                                  Dim Notice = Program.FindForm(Of frmDB_OutOfDateMessage)()
+                                  If Notice IsNot Nothing AndAlso Notice.Visible Then Program.Run(Sub() Notice.Close())
+                                  Return File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm"))(0).StartsWith("01,02,03,04,05,06,3,")
+                              End Function, "the saved history")
             Assert.StartsWith("01,02,03,04,05,06 x3 ", Program.Items(Main.lstAllNumbers)(0))
         End Using
     End Sub
