@@ -1117,10 +1117,9 @@ Partial Public Class frmSettings
 
     ''' <summary>
     ''' Reads the state's [XX-Defaults] section into the globals and writes them back as its user
-    ''' settings.
+    ''' settings. The button is disabled while a box is being edited.
     ''' </summary>
     Private Sub btnPrintDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintDefault.Click
-        If Not OnlyOneEditButtonSelected(btnPrintDefault) Then Exit Sub
         GetDefaultPrinterSettingsFromRegistry(Strings.Left(gCurrentState, 2))
         ChangeAllPrinterSettingsInRegistryToDefaultValuesFromGlobalVariables(Strings.Left(gCurrentState, 2))
         LoadGlobalPrinterVariablesIntoTextBoxesOnPrintTab()
