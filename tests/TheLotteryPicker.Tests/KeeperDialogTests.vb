@@ -99,6 +99,7 @@ Public Class KeeperDialogTests
             Assert.StartsWith("New File: ""Friday"" has been created...", Program.AnswerMessage())
             Assert.True(File.Exists(Path.Combine(ProgramDriver.ProgramFolder, "Friday.win")))
             Assert.Equal("Friday", Program.Run(Function() Program.MainForm.cboListOfKeepers.Text))
+            Program.WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "the new-file dialog to close")
 
             ' Rename the file that is shown.
             Program.Run(Sub() Program.MainForm.cboListOfKeepers.SelectedItem = "Mine")
