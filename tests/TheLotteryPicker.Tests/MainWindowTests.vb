@@ -167,7 +167,8 @@ Public Class MainWindowTests
             Program.WaitUntil(Function()
                                   Dim Notice = Program.FindForm(Of frmDB_OutOfDateMessage)()
                                   If Notice IsNot Nothing AndAlso Notice.Visible Then Program.Run(Sub() Notice.Close())
-                                  Return File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm"))(0).StartsWith("01,02,03,04,05,06,3,")
+                                  ' The file is read back whole; while the program writes it, it may be empty.
+                                  Return If(File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm")).FirstOrDefault(), "").StartsWith("01,02,03,04,05,06,3,")
                               End Function, "the saved history")
             Assert.StartsWith("01,02,03,04,05,06 x3 ", Program.Items(Main.lstAllNumbers)(0))
         End Using

@@ -24,6 +24,11 @@ Public Class ProgramDriver
     Public MainForm As frmMain
     Private UiThread As Thread
     Private StartError As Exception
+    ' The windows of earlier starts that did not end, which this program must leave alone.
+    Private EarlierForms As Form()
+    Private LastPosted As IAsyncResult
+    ' A hidden window of the program's thread, through which the end of its message loop is sent.
+    Private ThreadWindow As IntPtr
 
     Private Shared Function MakeProgramFolder() As String
         Dim Folder As String = Path.Combine(Path.GetTempPath(), "LotteryPickerTests-" & Process.GetCurrentProcess().Id)
@@ -108,8 +113,10 @@ Public Class ProgramDriver
         Next
         GetType(Module1).TypeInitializer.Invoke(Nothing, Nothing)
         Dim Driver As New ProgramDriver
+        Driver.EarlierForms = Application.OpenForms.Cast(Of Form).ToArray()
         Driver.UiThread = New Thread(Sub()
                                          Try
+                                             Driver.ThreadWindow = New Control().Handle
                                              Module1.Main()
                                          Catch ex As Exception
                                              Driver.StartError = ex
@@ -152,13 +159,13 @@ Public Class ProgramDriver
     ''' Starts an action on the UI thread without waiting, for actions that open a modal window.
     ''' </summary>
     Public Sub Post(ByVal Action As Action)
-        AnyForm().BeginInvoke(Action)
+        LastPosted = AnyForm().BeginInvoke(Action)
     End Sub
 
     Private Function AnyForm() As Control
         If MainForm IsNot Nothing AndAlso Not MainForm.IsDisposed Then Return MainForm
         For Each OpenForm As Form In Application.OpenForms
-            If OpenForm.IsHandleCreated AndAlso Not OpenForm.IsDisposed Then Return OpenForm
+            If Not EarlierForms.Contains(OpenForm) AndAlso OpenForm.IsHandleCreated AndAlso Not OpenForm.IsDisposed Then Return OpenForm
         Next
         Throw New InvalidOperationException("The program has no open window.")
     End Function
@@ -170,7 +177,7 @@ Public Class ProgramDriver
         If StartError IsNot Nothing Then Throw New Exception("The program stopped", StartError)
         Try
             For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If TypeOf OpenForm Is T AndAlso OpenForm.IsHandleCreated AndAlso OpenForm.Visible Then Return CType(OpenForm, T)
+                If TypeOf OpenForm Is T AndAlso Not EarlierForms.Contains(OpenForm) AndAlso OpenForm.IsHandleCreated AndAlso OpenForm.Visible Then Return CType(OpenForm, T)
             Next
         Catch ex As InvalidOperationException
             ' The list changed while it was read; the caller asks again.
@@ -210,6 +217,7 @@ Public Class ProgramDriver
                       Return Box IsNot Nothing
                   End Function, "a message box")
         Dim Message As String = MessageText(Box)
+        Dim OpenBefore As Form() = Application.OpenForms.Cast(Of Form).ToArray()
         Run(Sub()
                 For Each Item As Control In Box.Controls
                     If TypeOf Item Is Button AndAlso Item.Text.Replace("&", "") = ButtonText Then
@@ -220,14 +228,17 @@ Public Class ProgramDriver
                 Throw New InvalidOperationException("No button " & ButtonText & " on the message: " & Message)
             End Sub)
         WaitUntil(Function() Box.IsDisposed OrElse Not Box.Visible, "the message box to close")
-        ' Returns once the program has gone on to its next message or window.
+        ' Returns once the program has gone on: the posted action has ended, or its next message
+        ' or window is open.
+        WaitUntil(Function() LastPosted Is Nothing OrElse LastPosted.IsCompleted OrElse FindMessageBox() IsNot Nothing OrElse
+                      Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso Not OpenBefore.Contains(f)), "the program to go on")
         Run(Sub() Application.DoEvents())
         Return Message
     End Function
 
     Public Function FindMessageBox() As Form
         For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If OpenForm.GetType().Name = "MessageBoxForm" AndAlso OpenForm.Visible Then Return OpenForm
+            If OpenForm.GetType().Name = "MessageBoxForm" AndAlso OpenForm.Visible AndAlso Not EarlierForms.Contains(OpenForm) Then Return OpenForm
         Next
         Return Nothing
     End Function
@@ -253,15 +264,32 @@ Public Class ProgramDriver
         Try
             ' A user closes the open dialogs before the main window; they are closed the same way.
             For Attempt As Integer = 1 To 10
-                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot MainForm AndAlso f.Visible AndAlso Not TypeOf f Is frmSplash)
+                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot MainForm AndAlso f.Visible AndAlso Not TypeOf f Is frmSplash AndAlso Not EarlierForms.Contains(f))
                 If Dialog Is Nothing Then Exit For
                 Post(Sub() Dialog.Close())
                 WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "a dialog to close", 10)
             Next
             Post(Sub() MainForm.Close())
-            If Not UiThread.Join(20000) Then UiThread.Abort()
+            WaitForEnd()
         Catch ex As InvalidOperationException
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Waits for Main to return. A program that does not end is left to itself (aborting its
+    ''' thread could leave Mono's window system locked for every later start).
+    ''' </summary>
+    Public Sub WaitForEnd()
+        If Not UiThread.Join(5000) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) Not EarlierForms.Contains(f)) Then
+            ' Every window is closed, but Mono may send the end of the message loop to the thread
+            ' of the first start in this process (a user's run has that one thread only); it is
+            ' sent to this program's thread.
+            Dim XplatUI As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+            Dim MessageType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+            Dim PostMessage = XplatUI.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), MessageType, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+            PostMessage.Invoke(Nothing, {ThreadWindow, [Enum].ToObject(MessageType, &H12), IntPtr.Zero, IntPtr.Zero})
+        End If
+        If Not UiThread.Join(20000) Then Throw New TimeoutException("The program did not end. Open: " & OpenFormsText())
     End Sub
 
     ''' <summary>
@@ -318,7 +346,7 @@ Public Class ProgramDriver
     Public Sub AnswerPrintDialog()
         Dim Dialog As Form = Nothing
         WaitUntil(Function()
-                      Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                      Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso Not EarlierForms.Contains(f))
                       Return Dialog IsNot Nothing
                   End Function, "the print dialog")
         Run(Sub() Dialog.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())

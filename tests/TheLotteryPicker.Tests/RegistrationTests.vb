@@ -91,7 +91,7 @@ Public Class RegistrationTests
             Program.Run(Sub() ProgramDriver.Handler(Reminder, "LinkLabel3_LinkClicked", New LinkLabelLinkClickedEventArgs(Reminder.LinkLabel3.Links(0))))
             Program.WaitForBrowser("lotto-store.example/buynow.asp")
             Program.Post(Sub() Reminder.btnClose.PerformClick())
-            Program.WaitUntil(Function() Program.Ended, "the program to end")
+            Program.WaitForEnd()
         End Using
     End Sub
 

@@ -27,7 +27,7 @@ Public Class StartTests
         Using Program = ProgramDriver.Start()
             Program.Run(Sub() Assert.Equal(File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm")).Length, Program.MainForm.lstAllNumbers.Items.Count))
             Program.Run(Sub() Program.MainForm.MenuFileExit.PerformClick())
-            Program.WaitUntil(Function() Program.Ended, "the program to end")
+            Program.WaitForEnd()
         End Using
     End Sub
 
