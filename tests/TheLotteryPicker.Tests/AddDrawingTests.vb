@@ -38,8 +38,8 @@ Public Class AddDrawingTests
                               Return Program.FindForm(Of frmMatchingNumbers)() IsNot Nothing
                           End Function, "the save")
         Dim Check = Program.WaitForForm(Of frmMatchingNumbers)()
-        Program.Run(Sub() Check.Close())
-        Program.WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "the drawing dialog to close")
+        Program.CloseDialog(Check)
+        Program.WaitUntil(Function() Dialog.IsDisposed, "the drawing dialog to close")
     End Sub
 
     <Fact>
@@ -54,7 +54,7 @@ Public Class AddDrawingTests
             Program.Run(Sub() ProgramDriver.Handler(Dialog, "PictureBox1_Click"))
             Program.Post(Sub() ProgramDriver.Handler(Dialog, "MonthCalendar1_DateSelected", New DateRangeEventArgs(PowerballDay.AddDays(1), PowerballDay.AddDays(1))))
             Assert.StartsWith("Dates only allowed for a Wednesday or Saturday.", Program.AnswerMessage())
-            Program.Run(Sub() Dialog.Close())
+            Program.CloseDialog(Dialog)
 
             AddDrawing(Program, PowerballDay, "5", "14", "22", "38", "51", "9", "3")
             Assert.Equal("05,14,22,38,51,09,3," & PowerballDay.ToString("MM/dd/yyyy"), File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm"))(0))

@@ -63,7 +63,8 @@ Public Class DownloadTests
             ' Check the keepers against the new drawing.
             Program.Post(Sub() Updater.btnCheckNumbers.PerformClick())
             Dim Check = Program.WaitForForm(Of frmMatchingNumbers)()
-            Program.Run(Sub() Check.Close())
+            Program.CloseDialog(Check)
+            Program.WaitUntil(Function() Updater.IsDisposed, "the download window to close")
 
             ' Nothing is due any more.
             Updater = OpenDownload(Program)
@@ -130,6 +131,7 @@ Public Class DownloadTests
                             Program.WaitUntil(Function() Program.Run(Function() Updates.btnClose.Enabled AndAlso {"Message", "CONNECTION FAILED!"}.Any(Function(Last) Updates.RTB.Text.Contains(Last))), "the update check")
                             Dim Text = Program.Run(Function() Updates.RTB.Text)
                             Program.Run(Sub() Updates.btnClose.PerformClick())
+                            Program.WaitUntil(Function() Updates.IsDisposed, "the update window to close")
                             Return Text
                         End Function
             Dim First = Check()

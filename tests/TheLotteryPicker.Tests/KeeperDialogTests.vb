@@ -67,7 +67,7 @@ Public Class KeeperDialogTests
 
             Type(Program, Dialog, "09", "02", "03", "04", "05", "06")
             Program.Run(Sub() Dialog.btnEnterMoreNumbers.PerformClick())
-            Program.WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "the edit to close")
+            Program.WaitUntil(Function() Dialog.IsDisposed, "the edit to close")
             Assert.Equal({"02 03 04 05 09 06", "11 12 13 14 15 16"}, File.ReadAllLines(MineFile))
             Assert.Equal("2 Keepers", Program.Run(Function() Program.MainForm.NumberOfKeepers.Text))
         End Using
@@ -99,7 +99,7 @@ Public Class KeeperDialogTests
             Assert.StartsWith("New File: ""Friday"" has been created...", Program.AnswerMessage())
             Assert.True(File.Exists(Path.Combine(ProgramDriver.ProgramFolder, "Friday.win")))
             Assert.Equal("Friday", Program.Run(Function() Program.MainForm.cboListOfKeepers.Text))
-            Program.WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "the new-file dialog to close")
+            Program.WaitUntil(Function() Dialog.IsDisposed, "the new-file dialog to close")
 
             ' Rename the file that is shown.
             Program.Run(Sub() Program.MainForm.cboListOfKeepers.SelectedItem = "Mine")

@@ -68,7 +68,7 @@ Public Class MatchingTests
             Assert.Equal("12/31/2003", Program.Run(Function() AllNumbers(Check.cboDateToCheck.SelectedIndex, 7)))
             ' The sample rows win on their drawing, the jackpot among them.
             Assert.Contains("JackPot!", Results(Program, Check))
-            Program.Run(Sub() Check.Close())
+            Program.CloseDialog(Check)
 
             ' A keeper file with no rows.
             File.WriteAllText(Path.Combine(ProgramDriver.ProgramFolder, "Empty.win"), "")

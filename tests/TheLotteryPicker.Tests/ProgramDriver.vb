@@ -276,6 +276,16 @@ Public Class ProgramDriver
     End Sub
 
     ''' <summary>
+    ''' Closes a dialog as its close box does and waits until the program has gone on past it: the
+    ''' program disposes the dialogs it shows once they return, and an action sent before that would
+    ''' run inside the closing dialog's message loop, which no user can do.
+    ''' </summary>
+    Public Sub CloseDialog(ByVal Dialog As Form)
+        Run(Sub() Dialog.Close())
+        WaitUntil(Function() Dialog.IsDisposed, "the " & Dialog.Name & " to close")
+    End Sub
+
+    ''' <summary>
     ''' Waits for Main to return. A program that does not end is left to itself (aborting its
     ''' thread could leave Mono's window system locked for every later start).
     ''' </summary>

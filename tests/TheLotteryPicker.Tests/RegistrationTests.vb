@@ -75,14 +75,14 @@ Public Class RegistrationTests
             Dim Main = Program.MainForm
             ' The register form opens at start.
             Dim Register = Program.WaitForForm(Of frmRegister)()
-            Program.Run(Sub() Register.Close())
+            Program.CloseDialog(Register)
             Assert.True(Program.Run(Function() Main.MenuHelpRegister.Visible))
             Assert.StartsWith("Click REGISTER under the HELP MENU", Program.Run(Function() Main.lblRemindToRegister.Text))
 
             ' A gated job shows the notice and the register form.
             Program.Post(Sub() ProgramDriver.Field(Of Button)(Main, "_btnAllMatching").PerformClick())
             Register = Program.WaitForForm(Of frmRegister)()
-            Program.Run(Sub() Register.Close())
+            Program.CloseDialog(Register)
             Assert.Contains("It's Time to enter", Program.Items(Main.lstShowSelected))
 
             ' Closing shows the reminder; its links go to the browser and Close ends the program.
