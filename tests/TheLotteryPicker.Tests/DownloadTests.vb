@@ -1,3 +1,4 @@
+Imports System.Threading
 ''' <summary>
 ''' Download new drawings (toolbar, or at start) and Check for Updates, against the stand-in
 ''' server publishing what a test writes.
@@ -44,6 +45,10 @@ Public Class DownloadTests
         Program.Post(Sub() ProgramDriver.Handler(Program.MainForm, "ToolBar1_ButtonClick_1", New ToolBarButtonClickEventArgs(Program.MainForm.ToolBar1.Buttons(9))))
         Dim Updater = Program.WaitForForm(Of frmLiveDrawingsUpdater)()
         Program.WaitUntil(Function() Program.Run(Function() Updater.btnClose.Visible AndAlso Updater.RTB.Text.Length > 40), "the check")
+        ' A user reads the result before closing; the close aborts a check thread that is still
+        ' returning from the window, which can leave Mono's window system stuck.
+        Dim CheckThread = ProgramDriver.Field(Of Thread)(Updater, If(gGAME = "PB", "Thread_AutoAddDrawings_PB", "Thread_AutoAddDrawings_MM"))
+        Program.WaitUntil(Function() CheckThread Is Nothing OrElse Not CheckThread.IsAlive, "the check thread to end")
         Return Updater
     End Function
 
