@@ -351,7 +351,7 @@ Module Module1
     ''FOR FIRST TIME APPS ONLY!
     Public Function FirstRunRegistrySettings()
         ' Runs before any registry value is read or written here. If either sample file cannot be
-        ' copied, it shows a numbered error and asks the application to exit.
+        ' copied, it shows a numbered error and ends the program.
         CopyTestFilesOverOnFirstRunOnly()
 
         Dim ProgPath As String 'Path program was installed to.  Populates from registry.
@@ -815,7 +815,7 @@ Module Module1
 
         Catch ex As Exception
             MsgBox("ERROR 0001" & vbNewLine & "Error on initial setup. Please un-unstall, then re-install this program." & vbNewLine & "If you still have this error please contact QuaroTor Software.", MsgBoxStyle.Critical, ProgramName)
-            Application.Exit()
+            End
         End Try
 
 
@@ -1146,6 +1146,7 @@ Module Module1
                     ' while the dialog waits for the user.
                     FormMain.Timer2.Enabled = True
                     NewMessageForm.ShowDialog()
+                    NewMessageForm.Dispose()
                     Return False
 
 
@@ -1163,6 +1164,7 @@ Module Module1
 
                     FormMain.Timer2.Enabled = True
                     NewMessageForm.ShowDialog()
+                    NewMessageForm.Dispose()
 
                     Return False
             End Select
@@ -1751,7 +1753,6 @@ Module Module1
         Dim i As Integer
         Dim letter As String
         Dim dotCheck As String
-        Dim DotCheckTwo As String
         Dim LowerCaseEmail As String
 
         Dim hasDot As Boolean = False
@@ -1800,10 +1801,9 @@ Module Module1
             Return False
         End If
 
-        ' Check for a dot again, at three or two from the back
-        dotCheck = Mid(eMailEntered, ((length - 3)), 1)
-        DotCheckTwo = Mid(eMailEntered, ((length - 2)), 1)
-        If dotCheck <> "." And DotCheckTwo <> "." Then
+        ' Check for a dot again, with at least two characters after the last one
+        dotCheck = Mid(eMailEntered, InStrRev(eMailEntered, ".") + 1)
+        If Len(dotCheck) < 2 Then
             Return False
         End If
 
@@ -2282,9 +2282,8 @@ Module Module1
 
     Public Function ToolTips()
 
-        ' The delays are applied to a new frmMain instance created here, which is neither shown
-        ' nor returned.
-        Dim TipForm As New frmMain
+        ' The delays are applied to the main form that Main created.
+        Dim TipForm As frmMain = FormMain
 
         ' Delays are in milliseconds: half a second before the first tip, a tenth of a second
         ' between tips, and five seconds visible.

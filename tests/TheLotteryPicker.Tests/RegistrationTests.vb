@@ -103,10 +103,10 @@ Public Class RegistrationTests
         For Each Bad In {"", "Mary Ann", "O'Neil", "Smith-Jones", "R2D2"}
             Assert.False(NameIsValid(Bad), Bad)
         Next
-        For Each Good In {"mary@example.com", "Mary.Smith@Example.org", "a_b@c.de"}
+        For Each Good In {"mary@example.com", "Mary.Smith@Example.org", "a_b@c.de", "mary@example.info"}
             Assert.True(eMailIsValid(Good), Good)
         Next
-        For Each Bad In {"", "mary.example.com", "mary@examplecom", "mary smith@example.com", "mary@example.info"}
+        For Each Bad In {"", "mary.example.com", "mary@examplecom", "mary smith@example.com", "mary@example.c"}
             Assert.False(eMailIsValid(Bad), Bad)
         Next
     End Sub
