@@ -453,12 +453,12 @@ Public Class frmAdd_All_Files
         ' Test to see if all numbers are unique in the first 5 text boxes
         For Index = 0 To 4
             ' Every ordered pair is compared, so a repeat is met twice; the outer loop reaches the
-            ' lower index first, and that box gets the error. The comparison is of the box texts
-            ' as strings.
+            ' lower index first, and that box gets the error. The comparison is of the numeric
+            ' values, so "07" and "7" count as the same ball.
             For Index2 As Integer = 0 To 4
                 If Index <> Index2 Then
                     ' Now test to see if the same number was entered in more than once box
-                    If TB(Index).Text = TB(Index2).Text Then
+                    If Val(TB(Index).Text) = Val(TB(Index2).Text) Then
                         Message = "Warning, two boxes may NOT have the same value within the first 5 white boxes!"
                         NewMessage = "Warning, two boxes may NOT have the same value within the first 5 white boxes!"
                         Call ShowErrorAndReset(Index, NewMessage, Message)

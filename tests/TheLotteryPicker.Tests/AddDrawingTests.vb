@@ -56,6 +56,22 @@ Public Class AddDrawingTests
             Assert.StartsWith("Dates only allowed for a Wednesday or Saturday.", Program.AnswerMessage())
             Program.CloseDialog(Dialog)
 
+            ' The same ball in two boxes is refused, with or without a leading zero.
+            Program.Post(Sub() Program.MainForm.mnuLotteryAddDrawing.PerformClick())
+            Dialog = Program.WaitForForm(Of frmAdd_All_Files)()
+            Program.Run(Sub()
+                            ProgramDriver.Handler(Dialog, "PictureBox1_Click")
+                            ProgramDriver.Handler(Dialog, "MonthCalendar1_DateSelected", New DateRangeEventArgs(PowerballDay, PowerballDay))
+                            Dim Boxes = ProgramDriver.Field(Of TextBox())(Dialog, "TB")
+                            Dim Balls = {"7", "22", "07", "38", "51", "9", "3"}
+                            For i = 0 To Balls.Length - 1
+                                Boxes(i).Text = Balls(i)
+                            Next
+                        End Sub)
+            Program.Post(Sub() Dialog.btnEnterMoreNumbers.PerformClick())
+            Assert.StartsWith("Warning, two boxes may NOT have the same value", Program.AnswerMessage())
+            Program.CloseDialog(Dialog)
+
             AddDrawing(Program, PowerballDay, "5", "14", "22", "38", "51", "9", "3")
             Assert.Equal("05,14,22,38,51,09,3," & PowerballDay.ToString("MM/dd/yyyy"), File.ReadAllLines(Path.Combine(ProgramDriver.ProgramFolder, "AllNumbers.mwm"))(0))
 
