@@ -387,9 +387,10 @@ Partial Public Class frmImportFiles
     Function Make_A_NewKeeperFileUsingTheUserEnteredName()
 
         Dim blnIsError As Boolean = False
-        Dim KeeperNameStream As New System.IO.StreamWriter(gfileNameToSaveTo_FullPath)
+        Dim KeeperNameStream As System.IO.StreamWriter = Nothing
 
         Try
+            KeeperNameStream = New System.IO.StreamWriter(gfileNameToSaveTo_FullPath)
             ' Writing an empty string creates the file if it is missing and empties it if it
             ' already exists.
             KeeperNameStream.Write("")
@@ -638,15 +639,15 @@ Partial Public Class frmImportFiles
             'Get the last imaported file extension in order to override it because
             'the user could have renamed a .win or .mmb file to .txt but they are sure this is a good file
             'Add used file extension to this list in order to accept it as a good file
-            Dim words As String() = gFileNameToImport_FullPath.Split(New Char() {"."c})
+            Dim words As String() = gFileNameToImport_NameOnly_WithExtension.Split(New Char() {"."c})
             Dim lastExtension As Integer
             ' UBound(words) is the index of the part after the last dot. A value of 0 means the
-            ' path has no dot.
+            ' file name has no dot.
             lastExtension = UBound(words)
 
             If lastExtension > 0 Then
 
-                ' For example, "C:\data\draws.txt" splits into "C:\data\draws" and "txt", so
+                ' For example, "draws.txt" splits into "draws" and "txt", so
                 ' ".txt" is stored. The next dialog then offers it as the third filter.
                 strLastImportedFileExtension = "." & words(lastExtension)
 
