@@ -72,6 +72,10 @@ Partial Public Class frmImportFiles
             Exit Sub
         End If
 
+        If lstListOfSavedKeeperFiles.SelectedIndex = -1 Then
+            Exit Sub
+        End If
+
         ' Clearing the typed name is what sends btnNext_Click down its existing-list branch
         ' (Panel4) instead of the new-file branch (Panel3).
         txtImportFileNameToSaveTo.Text = ""
