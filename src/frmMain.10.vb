@@ -148,12 +148,12 @@ Partial Public Class frmMain
 
         ' The suggestion is built only when the database check passes.
         If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If cbo6.SelectedIndex < 0 Then Exit Sub
 
         ' cbo6Active marks this combo as the one driving the current calculation. It is cleared at
         ' the end of the method.
         cbo6Active = True
         Call ShowBusyCursor()
-        If cbo6.SelectedIndex < 0 Then Exit Sub
 
         ' The other selectors on the form are reset so only this combo's choice is in effect.
         Call ResetAllComboBoxesOnMainForm(Me)
