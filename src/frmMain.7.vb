@@ -594,11 +594,11 @@ Partial Public Class frmMain
 
             Catch ex As Exception
                 MsgBox("File not found " & gKeeperFile & " file." & vbCrLf & ex.Message, MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                ' FileWasFound becomes True only on an error, so Close is skipped when the reader
-                ' may never have been created.
+                ' FileWasFound becomes True only on an error. Close runs whenever the reader was
+                ' created.
                 FileWasFound = True
             Finally
-                If FileWasFound = False Then
+                If objReader IsNot Nothing Then
                     objReader.Close()
                 End If
                 ' Runs even after an error, showing however many keepers were read before it.
@@ -695,8 +695,6 @@ Partial Public Class frmMain
                     lstKeepers.Items.Add("")
                     lstKeepers.Items.Add(ReadTheListBox(RowNumber))
                     TotalTicks = RowNumber
-                Else
-                    lstKeepers.Items.Add(ReadTheListBox(RowNumber))
                 End If
                 Select Case RowNumber
                     ' The case list holds every sixth index from 11 to 521.
