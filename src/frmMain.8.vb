@@ -181,12 +181,18 @@ Partial Public Class frmMain
         End While
 
         ' If more lines exist, print another page.
-        If line <> Nothing Then
+        If streamToPrint.Peek() >= 0 Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
         End If
 
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+        ' Each print run starts from the top of the keeper file.
+        streamToPrint.DiscardBufferedData()
+        streamToPrint.BaseStream.Seek(0, SeekOrigin.Begin)
     End Sub
 #Region " Routines === MenuBar Options"
 
@@ -213,14 +219,15 @@ Partial Public Class frmMain
         Try
 
 
-            ' A relative path, so the file is looked up from the current directory. An open
+            ' The file is looked up in the program folder. An open
             ' failure skips the inner Try and is reported by the outer Catch.
-            streamToPrint = New StreamReader(gKeeperFile)
+            streamToPrint = New StreamReader(ProgramPath & "\" & gKeeperFile)
             Try
                 printFont = New Font("Arial", 10)
                 ' PrintPage calls go to the shared handler, which reads from streamToPrint and
                 ' printFont. Both must be set before the preview renders.
                 AddHandler document.PrintPage, AddressOf Me.PrintDocument1_PrintPage
+                AddHandler document.BeginPrint, AddressOf Me.PrintDocument1_BeginPrint
                 PV.Document = document
 
                 PV.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
@@ -257,7 +264,7 @@ Partial Public Class frmMain
         Dim document As New PrintDocument
 
         Try
-            streamToPrint = New StreamReader(gKeeperFile)
+            streamToPrint = New StreamReader(ProgramPath & "\" & gKeeperFile)
             Try
                 printFont = New Font("Arial", 10)
                 AddHandler document.PrintPage, AddressOf Me.PrintDocument1_PrintPage
@@ -328,10 +335,10 @@ Partial Public Class frmMain
     Private Sub mnuCopyKeeperRow_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim TempObject As New DataObject()
-        TempObject.SetData(lstKeepers.SelectedItem)
 
 
         Try
+            TempObject.SetData(lstKeepers.SelectedItem)
             ' The True argument keeps the data on the clipboard after the program exits.
             Clipboard.SetDataObject(TempObject, True)
 
@@ -391,6 +398,7 @@ Partial Public Class frmMain
         Dim DeleteKeeperFileButtonClicked As Integer
         TimerFlashNewNumberSelection.Stop()
         If Not IsDatabaseUpToDate(Me) Then Exit Sub
+        If gKeeperFile = "" Then Exit Sub
 
         Dim strTempFileName As String = ProgramPath & "\" & gKeeperFile
 

@@ -178,6 +178,8 @@ Public Class MainWindowTests
     Public Sub PrintPreviewAndPrintAllKeepers()
         Using Program = StartWith("01 02 03 04 05 06", "11 12 13 14 15 16")
             Dim Main = Program.MainForm
+            ' A page that ends on a blank row goes on to the rest of the file.
+            File.AppendAllLines(Path.Combine(ProgramDriver.ProgramFolder, "Mine.win"), Enumerable.Repeat("", 100).Concat({"21 22 23 24 25 26"}))
             Program.Post(Sub() Main.mnuFilePrintPreview.PerformClick())
             Dim Preview = Program.WaitForForm(Of PrintPreviewDialog)()
             Program.Run(Sub() Preview.Close())
@@ -188,6 +190,7 @@ Public Class MainWindowTests
             Dim Printout = Program.WaitForPrintout(Since)
             Assert.Contains("01 02 03 04 05 06", Printout)
             Assert.Contains("11 12 13 14 15 16", Printout)
+            Assert.Contains("21 22 23 24 25 26", Printout)
 
             ' With no keeper file left there is nothing to print.
             File.Delete(Path.Combine(ProgramDriver.ProgramFolder, "Mine.win"))
