@@ -292,7 +292,7 @@ Partial Public Class frmMain
                             If aPos2 = -1 Then
                                 MatchingList3(aPos) = strtoCheck
                                 MatchingList4(aPos) = str
-                            Else
+                            ElseIf MatchingList6(aPos) = "" AndAlso str <> MatchingList2(aPos) AndAlso str <> MatchingList4(aPos) Then
                                 MatchingList5(aPos) = strtoCheck
                                 MatchingList6(aPos) = str
                             End If
@@ -309,7 +309,7 @@ Partial Public Class frmMain
         ' Each group prints its first and second lines, then a third only if MatchingList6 was
         ' filled, then a blank separator line.
         If MatchersOnly = True Then
-            For j = 0 To MatchingList2.GetUpperBound(0)
+            For j = 0 To i - 1
                 lstShowSelected.Items.Add(MatchingList2(j) & " ")
                 lstShowSelected.Items.Add(MatchingList4(j) & " ")
                 If MatchingList6(j) <> "" Then

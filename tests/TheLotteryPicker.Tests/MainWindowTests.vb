@@ -60,8 +60,18 @@ Public Class MainWindowTests
             Program.Run(Sub() ProgramDriver.Field(Of Button)(Program.MainForm, "_btnAllMatching").PerformClick())
             Dim Shown = Program.Items(Program.MainForm.lstShowSelected)
             Assert.Equal({"01,02,03,04,05,06 x2 ", "01,02,03,04,05,06 x3 "}, Shown.Take(2).Select(Function(l) l.Substring(0, 21)).OrderBy(Function(l) l))
-            ' No other drawing repeats.
-            Assert.Equal(2, Shown.Count(Function(l) l.Trim() <> ""))
+            ' No other drawing repeats: one group and its blank line.
+            Assert.Equal(3, Shown.Length)
+        End Using
+
+        ' A row drawn three times shows each of its drawings once.
+        ProgramDriver.FreshInstall()
+        ProgramDriver.WriteHistory("PB", "01,02,03,04,05,06,2", "01,02,03,04,05,06,3", "01,02,03,04,05,06,4")
+        Using Program = ProgramDriver.Start()
+            Program.Run(Sub() ProgramDriver.Field(Of Button)(Program.MainForm, "_btnAllMatching").PerformClick())
+            Dim Shown = Program.Items(Program.MainForm.lstShowSelected)
+            Assert.Equal({"01,02,03,04,05,06 x2 ", "01,02,03,04,05,06 x3 ", "01,02,03,04,05,06 x4 "}, Shown.Take(3).Select(Function(l) l.Substring(0, 21)).OrderBy(Function(l) l))
+            Assert.Equal(4, Shown.Length)
         End Using
     End Sub
 
