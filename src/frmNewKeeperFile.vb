@@ -110,7 +110,7 @@ Public Class frmNewKeeperFile
 
         Else
             ' From here the name is accepted. The setting and gKeeperFile are updated before the
-            ' file work and are put back only if the rename block below throws.
+            ' file work and are put back only if the file work below throws.
             NewKeeperFileCreated = True
             JustCreatedANewFile = True
             ' Persisted through SaveSetting, so the name outlasts this session.
@@ -126,6 +126,10 @@ Public Class frmNewKeeperFile
                     SreamWriter.Close()
                 Catch ex As Exception
                     MsgBox("Error: " & ex.Message & vbCrLf & "Try a different file name.", MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    gKeeperFile = OldName
+                    SaveSetting("The Lottery Picker", "Program Settings", "Last Keeper File", gKeeperFile)
+                    NewKeeperFileCreated = False
+                    Exit Function
                 End Try
             End If
             'The code below will rename the keeperfile if the user needed to rename it.
@@ -163,6 +167,8 @@ Public Class frmNewKeeperFile
                 MsgBox("Error: " & ex.Message & vbCrLf & "Could not rename file!.", MsgBoxStyle.Critical, "The Lottery Picker 2007")
                 gKeeperFile = OldName
                 SaveSetting("The Lottery Picker", "Program Settings", "Last Keeper File", gKeeperFile)
+                NewKeeperFileCreated = False
+                Exit Function
             End Try
 
             'let the user know which file he just created.
