@@ -243,6 +243,14 @@ Partial Public Class frmPrint
 
                 Dim NumberHi As Integer
                 NumberHi = CInt(Val(ParseNumbers(j)))
+                If NumberHi > HighestLotteryNumber Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf _
+                           & "The number you were trying to print was:  " & CStr(NumberHi) _
+                           & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf _
+                           & "The highest number now allowed is : " & CStr(HighestLotteryNumber), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    Exit Do
+                End If
                 AllLotteryNumbers(NumberHi) = True
 
             Next j
@@ -290,6 +298,7 @@ Partial Public Class frmPrint
             End If
         Loop
 
+        myBrush.Dispose()
 
     End Function
 
@@ -502,6 +511,9 @@ Partial Public Class frmPrint
                             Exit For
                         End If
                     Next CurrentY_MB
+                    If (CurrentMoneyBallNumber = HighestMoneyBallNumber + 1) Then
+                        Exit For
+                    End If
                 Next CurrentX_MB
             Next CurrentMoneyBallNumber
 
@@ -532,6 +544,14 @@ Partial Public Class frmPrint
 
                 Dim NumberHi As Integer
                 NumberHi = CInt(Val(ParseNumbers(j)))
+                If NumberHi > HighestLotteryNumber Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf _
+                           & "The number you were trying to print was:  " & CStr(NumberHi) _
+                           & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf _
+                           & "The highest number now allowed is : " & CStr(HighestLotteryNumber), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    Exit Do
+                End If
                 AllLotteryNumbers(NumberHi) = True
 
             Next j
@@ -573,6 +593,8 @@ Partial Public Class frmPrint
                 Exit Do
             End If
         Loop
+
+        myBrush.Dispose()
 
     End Function
 
@@ -746,6 +768,14 @@ Partial Public Class frmPrint
 
                 Dim NumberHi As Integer
                 NumberHi = CInt(Val(ParseNumbers(j)))
+                If NumberHi > HighestLotteryNumber Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf _
+                           & "The number you were trying to print was:  " & CStr(NumberHi) _
+                           & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf _
+                           & "The highest number now allowed is : " & CStr(HighestLotteryNumber), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    Exit Do
+                End If
                 AllLotteryNumbers(NumberHi) = True
 
             Next j
@@ -784,6 +814,7 @@ Partial Public Class frmPrint
             End If
         Loop
 
+        myBrush.Dispose()
 
     End Function
 
