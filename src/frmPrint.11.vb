@@ -348,8 +348,13 @@ Partial Public Class frmPrint
                 ' Val turns "04" into 4, and a non-numeric token into 0, which only sets the
                 ' undrawn slot 0.
                 a = Val(num_array(count))
-                ' Main numbers have no range check: one above total_lottery_numbers fails on this
-                ' index. Only the bonus is checked.
+                If a > total_lottery_numbers Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine + vbNewLine + "The number you were trying to print was:  " & CStr(a) + vbNewLine + vbNewLine + "You may be trying to print old numbers. " + vbNewLine + vbNewLine + "The highest number now allowed is : " & CStr(total_lottery_numbers), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    Exit While
+                End If
+                ' Main numbers above total_lottery_numbers stop the job with a warning, as the
+                ' bonus does.
                 lotteryPrintArray(a) = True
             Next
 
@@ -387,6 +392,7 @@ Partial Public Class frmPrint
             '
             '
         End While   '<<------ This is the end of the print loop.   .
+        myBrush.Dispose()
         '
         '
         '
@@ -718,8 +724,13 @@ Partial Public Class frmPrint
             num_array = Split(gNumbers)
             For count = 0 To 4
                 a = Val(num_array(count))
-                ' Main numbers must lie between 0 and total_lottery_numbers, since only the bonus
-                ' is range-checked.
+                If a > total_lottery_numbers Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine + vbNewLine + "The number you were trying to print was:  " & CStr(a) + vbNewLine + vbNewLine + "You may be trying to print old numbers. " + vbNewLine + vbNewLine + "The highest number now allowed is : " & CStr(total_lottery_numbers), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    Exit While
+                End If
+                ' Main numbers must not be negative; ones above total_lottery_numbers stop the
+                ' job with a warning.
                 lotteryPrintArray(a) = True
             Next
 
@@ -766,6 +777,7 @@ Partial Public Class frmPrint
             '
             '
         End While   '<<------ This is the end of the print loop.   .
+        myBrush.Dispose()
         '
         '
         '
@@ -1029,6 +1041,11 @@ Partial Public Class frmPrint
             num_array = Split(gNumbers)
             For count = 0 To 4
                 a = Val(num_array(count))
+                If a > total_lottery_numbers Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine + vbNewLine + "The number you were trying to print was:  " & CStr(a) + vbNewLine + vbNewLine + "You may be trying to print old numbers. " + vbNewLine + vbNewLine + "The highest number now allowed is : " & CStr(total_lottery_numbers), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    Exit While
+                End If
                 lotteryPrintArray(a) = True
             Next
 
@@ -1063,6 +1080,7 @@ Partial Public Class frmPrint
             End If
             '
         End While   '<<----EWhile
+        myBrush.Dispose()
         '
         '
     End Function
