@@ -192,10 +192,19 @@ Partial Public Class frmPrint
             'Despite what method calls this function, it still acts like a keeper is being sent
             myCharArray = Split(newMoneyBallNumber, " ")
             ' Only the first five fields are main numbers; Val turns "07" into 7, which indexes
-            ' BlankArray directly, so each value must lie between 0 and
-            ' HighestPossibleLotteryNumber.
+            ' BlankArray directly. A value above HighestPossibleLotteryNumber stops the job with a
+            ' warning, as the money ball does.
             For Index2 = 0 To 4
                 MoneyBallNumber = Val(myCharArray(Index2))
+                If MoneyBallNumber > HighestPossibleLotteryNumber Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine & vbNewLine _
+                           & "The number you were trying to print was:  " & MoneyBallNumber & vbNewLine & vbNewLine _
+                           & "You may be trying to print old numbers. " & vbNewLine & vbNewLine _
+                           & "The highest number now allowed is : " & HighestPossibleLotteryNumber, MsgBoxStyle.Critical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    drawBrush.Dispose()
+                    Exit Function
+                End If
                 BlankArray(MoneyBallNumber) = True
             Next Index2
 
@@ -215,6 +224,7 @@ Partial Public Class frmPrint
                 ' Cancelling the PrintPageEventArgs abandons the whole print job, not just this
                 ' play.
                 ev.Cancel = True
+                drawBrush.Dispose()
                 Exit Function
             End If
             BlankArrayMB(MoneyBallNumber) = True
@@ -231,8 +241,12 @@ Partial Public Class frmPrint
                 End If
             Next Index1
             ' A slip holds five plays; any later keepers wait for the next PrintPage call.
-            If NumberOfRounds = 5 Then Exit Function
+            If NumberOfRounds = 5 Then
+                drawBrush.Dispose()
+                Exit Function
+            End If
         End While
+        drawBrush.Dispose()
 
     End Function
 
