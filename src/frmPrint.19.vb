@@ -15,16 +15,16 @@ Partial Public Class frmPrint
         'PRINT SETUP
         intNumberOfPlaySlips = 1
         'Slip Positions
-        OKMultiDraw2 = New Rectangle(166 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        OKMultiDraw2 = New Rectangle(166 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         ' Each box adds gMultiPlay_H_Space once per step from draw 2, so draw 4 gets two spacings.
         ' The fractional base is converted to Integer when passed to Rectangle, and VB rounds
         ' halves to even, so with zero offsets 185.5 gives x 186 and 224.5 gives x 224.
-        OKMultiDraw4 = New Rectangle(185.5 + gMultiPlay_H_Space * 2 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        OKMultiDraw4 = New Rectangle(185.5 + gMultiPlay_H_Space * 2 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         OKMultiDraw6 = New Rectangle(205 + gMultiPlay_H_Space * 4 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         OKMultiDraw8 = New Rectangle(224.5 + gMultiPlay_H_Space * 6 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        OKMultiDraw3 = New Rectangle(166 + gMultiPlay_H_Space * 1 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
-        OKMultiDraw5 = New Rectangle(185.5 + gMultiPlay_H_Space * 3 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        OKMultiDraw3 = New Rectangle(166 + gMultiPlay_H_Space * 1 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        OKMultiDraw5 = New Rectangle(185.5 + gMultiPlay_H_Space * 3 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         OKMultiDraw7 = New Rectangle(205 + gMultiPlay_H_Space * 5 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         OKMultiDraw9 = New Rectangle(224.5 + gMultiPlay_H_Space * 7 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
