@@ -293,8 +293,8 @@ Partial Public Class frmPrint
         Me.SCMultiDraw10 = New Rectangle(244 + (gMultiPlay_H_Space * 8) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
         ' Boxes 15 and 20 continue the second row from base X 263.5 and 282.5.
-        Me.SCMultiDraw15 = New Rectangle(263.5 + (gMultiPlay_H_Space * 7) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
-        Me.SCMultiDraw20 = New Rectangle(282.5 + (gMultiPlay_H_Space * 8) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SCMultiDraw15 = New Rectangle(263.5 + (gMultiPlay_H_Space * 9) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SCMultiDraw20 = New Rectangle(282.5 + (gMultiPlay_H_Space * 10) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         'good the way it is
         Me.SCRecPowerPlay = New Rectangle(107 + gPP_H_Adjustment, 659 + gPP_V_Adjustment, gWB_BlockWidth, gWB_BlockHeight)
 
@@ -570,8 +570,8 @@ Partial Public Class frmPrint
         Me.SD_MultiDraw4 = New Rectangle(156.2 + (gMultiPlay_H_Space * 6) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         Me.SD_MultiDraw5 = New Rectangle(131.2 + (gMultiPlay_H_Space * 5) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         Me.SD_MultiDraw6 = New Rectangle(106.2 + (gMultiPlay_H_Space * 4) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
-        Me.SD_MultiDraw7 = New Rectangle(81.2 + (gMultiPlay_H_Space * 2) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
-        Me.SD_MultiDraw8 = New Rectangle(56.2 + (gMultiPlay_H_Space * 3) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SD_MultiDraw7 = New Rectangle(81.2 + (gMultiPlay_H_Space * 3) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SD_MultiDraw8 = New Rectangle(56.2 + (gMultiPlay_H_Space * 2) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         Me.SD_MultiDraw9 = New Rectangle(31.2 + (gMultiPlay_H_Space * 1) + gMultiPlay_H_Align, 80 - 1 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
         ' Its Y base of 93 sits 14 units below the multi-draw row base of 79.
