@@ -321,14 +321,15 @@ Partial Public Class frmPrint
 
             'Test Printer Calibration
             If gEnablePrinterTest = True Then
-                ' Test mode adds the filled box and "123" here. The real slip number and the
-                ' advance-play box below sit outside this If, so they are drawn in both modes.
+                ' Test mode adds the filled box and "123" in place of the real slip number. The
+                ' advance-play box below sits outside this If, so it is drawn in both modes.
                 ev.Graphics.FillRectangle(myBrush, VAOptionalPlays)
                 'Print Slip Number
                 ev.Graphics.DrawString("123", SlipNumberdrawFont, SlipNumberdrawBrush, CSng(gSlipNumber_H_Align), CSng(gSlipNumber_V_Align))
+            Else
+                'Print Slip Number
+                GetPlaySlipNumberAndPrintNumberOnSlip(SlipNumberdrawFont, SlipNumberdrawBrush, gSlipNumber_H_Align, gSlipNumber_V_Align, ev)
             End If
-            'Print Slip Number
-            GetPlaySlipNumberAndPrintNumberOnSlip(SlipNumberdrawFont, SlipNumberdrawBrush, gSlipNumber_H_Align, gSlipNumber_V_Align, ev)
             'Print Option Plays
             If chkAdvancePlay.Checked Then
                 ' On the final page the optional-play box follows chkAdvancePlay. On earlier pages
