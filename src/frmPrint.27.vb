@@ -371,9 +371,6 @@ Partial Public Class frmPrint
                 ChkLstKeepers.SetItemChecked(intCounter, True)
             Next intCounter
             btnClearAll.Text = "UnCheck All"
-            ' Here the slip count comes from the total item count, blank items included. For
-            ' example, 23 items give Ceiling(23 / 5) = 5 slips.
-            lblPlaySlips.Text = System.Math.Ceiling(ChkLstKeepers.Items.Count / RowsPerSlip())
         End If
 
 
@@ -386,6 +383,7 @@ Partial Public Class frmPrint
         Next intChoice
 
         lblTotalSelected.Text = intTotalSelected & " Selected"
+        lblPlaySlips.Text = System.Math.Ceiling(intTotalSelected / RowsPerSlip())
         Call WhatToCalculate()
     End Sub
 
@@ -594,6 +592,8 @@ Partial Public Class frmPrint
             ctl = pnlRePrintCheckBoxHolder.Controls(z)
             If TypeOf ctl Is CheckBox Then
                 pnlRePrintCheckBoxHolder.Controls.Remove(ctl)
+                RemoveHandler CType(ctl, CheckBox).Click, AddressOf CheckBoxArray_Click
+                ctl.Dispose()
             End If
 
         Next z
