@@ -390,11 +390,12 @@ EndWhiteFor:
                         RectRed(Num) = New Rectangle(xStartPowerBall_H + gMB_H_Space * x, yStartPowerBall_V + gMB_V_Space * y, gMB_BlockWidth, gMB_BlockHeight)
                         Num = Num + 1
                         If Num = MaxPowerBallLimit + 1 Then
-                            Exit For
+                            GoTo EndRedFor
                         End If
                     Next
                 Next
             Next
+EndRedFor:
 
             ' The flags are rebuilt for every play so marks from one play never carry into the
             ' next section; test mode turns every flag on instead.
@@ -423,6 +424,12 @@ EndWhiteFor:
 
             For n = 0 To 4
                 Num = Val(Everything(n))
+                If Num > MaxBoardLimit Then
+                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf & "The number you were trying to print was:  " & CStr(Num) & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf & "The highest number now allowed is : " & CStr(MaxBoardLimit), vbCritical, "The Lottery Picker 2007")
+                    ev.Cancel = True
+                    solidBrush2.Dispose()
+                    Exit Function
+                End If
                 FillNumber(Num) = True
             Next
             Dim MaxPowerBall As Integer
@@ -433,6 +440,7 @@ EndWhiteFor:
             If MaxPowerBall > MaxPowerBallLimit Then
                 MsgBox("You are trying to print Money-Ball numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf & "The Money-Ball you were trying to print was:  " & CStr(MaxPowerBall) & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf & "Please note: Mega Millions has changed the number matrix.  The highest Money-Ball now allowed is : " & CStr(MaxPowerBallLimit), vbCritical, "The Lottery Picker 2007")
                 ev.Cancel = True
+                solidBrush2.Dispose()
                 Exit Function
             End If
             FillPowerBallNumber(MaxPowerBall) = True
@@ -459,6 +467,7 @@ EndWhiteFor:
             End If
 
         End While
+        solidBrush2.Dispose()
 
     End Function
 
