@@ -14,6 +14,9 @@ Partial Public Class frmPrint
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
+            myBrush.Dispose()
+            SlipNumberdrawFont.Dispose()
+            SlipNumberdrawBrush.Dispose()
         End If
         ' The base call runs whether or not disposing is True, so the form's window handle and
         ' child controls are released on both paths.
