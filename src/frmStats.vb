@@ -555,6 +555,7 @@ Public Class frmStats
         ' Characters 13 and 14 of a listing line hold the ball number, because "Found ball #" is
         ' 12 characters long. Trim removes the pad space after a one-digit ball, so "Found ball #7
         ' 12  times" yields "7".
+        If Me.lstResults.SelectedIndex = -1 Then Exit Sub
         NumberIn = Trim(Mid(Me.lstResults.SelectedItem, 13, 2))
         Module1.Make_It_A_Two_Digit_Number(NumberIn)
         ' A ball may appear only once in a row. The comparison is against the text already in each
@@ -585,6 +586,7 @@ Public Class frmStats
     Private Sub LstMoneyballs_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstMoneyballs.SelectedIndexChanged
         Dim NumberIn As String
         ' Parsed exactly like the white ball list, from the same fixed character positions.
+        If Me.LstMoneyballs.SelectedIndex = -1 Then Exit Sub
         NumberIn = Trim(Mid(Me.LstMoneyballs.SelectedItem, 13, 2))
         Module1.Make_It_A_Two_Digit_Number(NumberIn)
 
