@@ -528,24 +528,24 @@ Partial Public Class frmPrint
         ' and VB rounds an exact .5 to the even neighbour. With whole-number globals at 0, 146.5
         ' becomes 146, 185.5 becomes 186 and 657.5 becomes 658.
         MEMultiDraw2.X = 146.5 + gMultiPlay_H_Align
-        ' The 2 to 5 row takes its Y from gMultiPlay_V_Space only, while the 6 to 20 row takes
-        ' only gMultiPlay_V_Align. Each of those globals therefore moves just one Maine row.
-        MEMultiDraw2.Y = 657.5 + gMultiPlay_V_Space
+        ' gMultiPlay_V_Align moves both Maine rows; gMultiPlay_V_Space moves only the 2 to 5
+        ' row.
+        MEMultiDraw2.Y = 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align
         MEMultiDraw2.Width = gWB_BlockWidth
         MEMultiDraw2.Height = gWB_BlockHeight
 
         MEMultiDraw3.X = (166 + (gMultiPlay_H_Space * 1)) + gMultiPlay_H_Align
-        MEMultiDraw3.Y = 657.5 + gMultiPlay_V_Space
+        MEMultiDraw3.Y = 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align
         MEMultiDraw3.Width = gWB_BlockWidth
         MEMultiDraw3.Height = gWB_BlockHeight
 
         MEMultiDraw4.X = (185.5 + (gMultiPlay_H_Space * 2)) + gMultiPlay_H_Align
-        MEMultiDraw4.Y = 657.5 + gMultiPlay_V_Space
+        MEMultiDraw4.Y = 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align
         MEMultiDraw4.Width = gWB_BlockWidth
         MEMultiDraw4.Height = gWB_BlockHeight
 
         MEMultiDraw5.X = (205 + (gMultiPlay_H_Space * 3)) + gMultiPlay_H_Align
-        MEMultiDraw5.Y = 657.5 + gMultiPlay_V_Space
+        MEMultiDraw5.Y = 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align
         MEMultiDraw5.Width = gWB_BlockWidth
         MEMultiDraw5.Height = gWB_BlockHeight
 
@@ -589,14 +589,14 @@ Partial Public Class frmPrint
 
         ' MultiDraw15 shares index 7 with MultiDraw9, and MultiDraw20 shares index 8 with
         ' MultiDraw10. Those pairs keep a fixed gap of 58.5 and 58 base units whatever H_Space is.
-        MEMultiDraw15.X = (263.5 + (gMultiPlay_H_Space * 7)) + gMultiPlay_H_Align
+        MEMultiDraw15.X = (263.5 + (gMultiPlay_H_Space * 9)) + gMultiPlay_H_Align
         MEMultiDraw15.Y = 643.5 + gMultiPlay_V_Align
 
         MEMultiDraw15.Width = gWB_BlockWidth
         MEMultiDraw15.Height = gWB_BlockHeight
 
 
-        MEMultiDraw20.X = (282.5 + (gMultiPlay_H_Space * 8)) + gMultiPlay_H_Align
+        MEMultiDraw20.X = (282.5 + (gMultiPlay_H_Space * 10)) + gMultiPlay_H_Align
         MEMultiDraw20.Y = 643.5 + gMultiPlay_V_Align
 
         MEMultiDraw20.Width = gWB_BlockWidth

@@ -254,24 +254,24 @@ Partial Public Class frmPrint
 
         'MultiPlay
 
-        NH_MultiDraw2 = New Rectangle(166 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        NH_MultiDraw2 = New Rectangle(166 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         ' Box 3 shares box 2's base x of 166, but adds four gMultiPlay_H_Space steps and uses the
         ' upper row. Boxes 5, 7 and 9 pair with 4, 6 and 8 the same way.
         NH_MultiDraw3 = New Rectangle(166 + gMultiPlay_H_Space * 4 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        NH_MultiDraw4 = New Rectangle(185.5 + gMultiPlay_H_Space * 1 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        NH_MultiDraw4 = New Rectangle(185.5 + gMultiPlay_H_Space * 1 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         NH_MultiDraw5 = New Rectangle(185.5 + gMultiPlay_H_Space * 5 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        NH_MultiDraw6 = New Rectangle(205 + gMultiPlay_H_Space * 2 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        NH_MultiDraw6 = New Rectangle(205 + gMultiPlay_H_Space * 2 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         NH_MultiDraw7 = New Rectangle(205 + gMultiPlay_H_Space * 6 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        NH_MultiDraw8 = New Rectangle(224.5 + gMultiPlay_H_Space * 3 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        NH_MultiDraw8 = New Rectangle(224.5 + gMultiPlay_H_Space * 3 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         NH_MultiDraw9 = New Rectangle(224.5 + gMultiPlay_H_Space * 7 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
         NH_MultiDraw10 = New Rectangle(244 + gMultiPlay_H_Space * 8 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        NH_MultiDraw15 = New Rectangle(263.5 + gMultiPlay_H_Space * 7 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
-        NH_MultiDraw20 = New Rectangle(282.5 + gMultiPlay_H_Space * 8 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        NH_MultiDraw15 = New Rectangle(263.5 + gMultiPlay_H_Space * 9 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        NH_MultiDraw20 = New Rectangle(282.5 + gMultiPlay_H_Space * 10 + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
         'PowerPlay
         NH_RecPowerPlay = New Rectangle(8 + gPP_H_Adjustment, 646 + gPP_V_Adjustment, gWB_BlockWidth, gWB_BlockHeight)

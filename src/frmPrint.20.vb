@@ -276,16 +276,16 @@ Partial Public Class frmPrint
 
         'MULTI-DRAW SYMBOLS FOR SO CAL
         'good the way it is
-        Me.SCMultiDraw2 = New Rectangle(166 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SCMultiDraw2 = New Rectangle(166 + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         ' With all offsets 0, the first-row X values 166, 185.5, 205 and 224.5 become 166, 186,
         ' 205 and 224 after rounding to even. The spacing between boxes is therefore not uniform.
-        Me.SCMultiDraw3 = New Rectangle(185.5 + (gMultiPlay_H_Space * 1) + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
-        Me.SCMultiDraw4 = New Rectangle(205 + (gMultiPlay_H_Space * 2) + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
-        Me.SCMultiDraw5 = New Rectangle(224.5 + (gMultiPlay_H_Space * 3) + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SCMultiDraw3 = New Rectangle(185.5 + (gMultiPlay_H_Space * 1) + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SCMultiDraw4 = New Rectangle(205 + (gMultiPlay_H_Space * 2) + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        Me.SCMultiDraw5 = New Rectangle(224.5 + (gMultiPlay_H_Space * 3) + gMultiPlay_H_Align, 659 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         'good the way it is
         Me.SCMultiDraw6 = New Rectangle(166 + (gMultiPlay_H_Space * 4) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         ' The second row uses Y 646 + gMultiPlay_V_Align and no V_Space, while the first row uses
-        ' 659 + V_Space and no V_Align. Each vertical setting therefore moves only one row.
+        ' 659 + V_Space + V_Align. V_Align therefore moves both rows, V_Space only the first.
         Me.SCMultiDraw7 = New Rectangle(185.5 + (gMultiPlay_H_Space * 5) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         Me.SCMultiDraw8 = New Rectangle(205 + (gMultiPlay_H_Space * 6) + gMultiPlay_H_Align, 646 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
         'good the way it is

@@ -359,15 +359,15 @@ Partial Public Class frmPrint
     Function PrintPowerball_VT()
 
         intNumberOfPlaySlips = 1
-        ' Boxes 2 to 5 sit on a row at y 657.5 + gMultiPlay_V_Space, with base x values 146.5,
-        ' 166, 185.5 and 205. VT_MultiDraw2 is the only box without an H_Space term.
-        VT_MultiDraw2 = New Rectangle(146.5 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        ' Boxes 2 to 5 sit on a row at y 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align, with base
+        ' x values 146.5, 166, 185.5 and 205. VT_MultiDraw2 is the only box without an H_Space term.
+        VT_MultiDraw2 = New Rectangle(146.5 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        VT_MultiDraw3 = New Rectangle(146 + 20 + gMultiPlay_H_Space * 1 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        VT_MultiDraw3 = New Rectangle(146 + 20 + gMultiPlay_H_Space * 1 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        VT_MultiDraw4 = New Rectangle(146 + 39.5 + gMultiPlay_H_Space * 2 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        VT_MultiDraw4 = New Rectangle(146 + 39.5 + gMultiPlay_H_Space * 2 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        VT_MultiDraw5 = New Rectangle(146 + 59 + gMultiPlay_H_Space * 3 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space, gWB_BlockWidth, gWB_BlockHeight)
+        VT_MultiDraw5 = New Rectangle(146 + 59 + gMultiPlay_H_Space * 3 + gMultiPlay_H_Align, 657.5 + gMultiPlay_V_Space + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
         ' Boxes 6 and up sit on a second row at y 643.5 + gMultiPlay_V_Align. Their base x values
         ' repeat the first row's (146.5, 166, 185.5, 205, then 224.5), and the index term
@@ -384,9 +384,9 @@ Partial Public Class frmPrint
 
         ' For the 15 box the base x works out to 263.5 and the index multiplier is 7. For the 20
         ' box below, the base x is 282.5 and the multiplier is 8.
-        VT_MultiDraw15 = New Rectangle(146 + 117.5 + gMultiPlay_H_Space * 7 + gMultiPlay_H_Align, 643.5 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        VT_MultiDraw15 = New Rectangle(146 + 117.5 + gMultiPlay_H_Space * 9 + gMultiPlay_H_Align, 643.5 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
-        VT_MultiDraw20 = New Rectangle(146 + 136.5 + gMultiPlay_H_Space * 8 + gMultiPlay_H_Align, 643.5 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
+        VT_MultiDraw20 = New Rectangle(146 + 136.5 + gMultiPlay_H_Space * 10 + gMultiPlay_H_Align, 643.5 + gMultiPlay_V_Align, gWB_BlockWidth, gWB_BlockHeight)
 
         ' The base position works out to x 107 and y 658, shifted by the same gPP adjustments the
         ' TN power-play boxes use.
