@@ -147,7 +147,7 @@ Partial Public Class frmMain
         End If
 
         ' The suggestion is built only when the database check passes.
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
         If cbo6.SelectedIndex < 0 Then Exit Sub
 
         ' cbo6Active marks this combo as the one driving the current calculation. It is cleared at
@@ -398,7 +398,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub Label17_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDisplayUsersSelectedNumbers.Click
 
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A   
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
         TimerFlashNewNumberSelection.Stop()
         gNumberOfTimesResultsNumberFlashed = 0
 
@@ -543,7 +543,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
         ' The import form opens only after the database check passes.
         LoadImportFilesForm()
     End Sub
@@ -554,7 +554,7 @@ Partial Public Class frmMain
             Call UnRegisteredUserInfo()
             Exit Sub
         End If
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
 
         ' gGeneratingNumberRange stays True while the range is validated and loaded. Every early
         ' exit below sets it back to False before leaving.
@@ -633,7 +633,7 @@ Partial Public Class frmMain
         ' Marking a custom range as loaded and enabling Button4 lets the user reset back to the
         ' default range later.
         gModifiedNumberRangeCurrentlyLoaded = True
-        Button4.Enabled = True  '//2.0.1.0018-B
+        Button4.Enabled = True
         ClearDateRangeBoxesOnMainForm(Me)    '//BY 2.0.1.0018-C
         gGeneratingNumberRange = False
 
@@ -726,16 +726,16 @@ Partial Public Class frmMain
     ''' and the handler does nothing else.
     ''' </summary>
     Private Sub txtDateStart_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDateStart.Click
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
     End Sub
 
     Private Sub txtEndDate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEndDate.Click
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
     End Sub
 
     Private Sub btnTotalTimesDrawnEachBall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTotalTimesDrawnEachBall.Click
         '//if ProgramDisabled  = True - IsDatabaseUpToDate will call UnRegisteredUserInfo()
-        If IsDatabaseUpToDate(Me) = False Then Exit Sub '//2.0.1.0018-A
+        If IsDatabaseUpToDate(Me) = False Then Exit Sub
 
         ' The statistics form opens only after the database check passes.
         Call LoadFormStats() 'Shows form on load

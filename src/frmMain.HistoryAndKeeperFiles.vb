@@ -154,7 +154,6 @@ Partial Public Class frmMain
             TotalRows.Text = "0 Drawings"
             ProgBar.Text = "Drawings from " & gStartDateRange & " to " & gEndDateRange
         Else
-            'S030908
             TotalRows.Text = gTotalDrawingsLoaded & " Drawings"
 
             FinishingAddingNewAllNumbers()
@@ -217,7 +216,6 @@ Partial Public Class frmMain
         Else
             If Not DeletedKeeperFile Then
                 If Not NewKeeperFileCreated Then
-                    ''S030908
                     lblShowNumberAdded.Text = "File loaded: " & vbCrLf & "(" & Mid(gKeeperFile, 1, Len(gKeeperFile) - 4) & ")"
                     lblShowNumberAdded.Visible = True
                     Timer2.Enabled = True
@@ -347,7 +345,6 @@ Partial Public Class frmMain
     ''' picks a listed file, persists it and shows it, or clears the choice when none exist.
     ''' </summary>
     Public Function GetAllKeeperFilesAndDisplayIntoComboBox()
-        'S030908
         Dim MyDirectory As New DirectoryInfo(Environment.CurrentDirectory)
         Dim Files As FileInfo() = MyDirectory.GetFiles()
         Dim ONLYFilesWithGoodExtensions As String
@@ -423,7 +420,6 @@ Partial Public Class frmMain
                 Next fileItem
         End Select
 
-        'S030908
         Select Case gGAME
             ' The name kept out of the combo box depends on the game.
             Case "PB"
@@ -471,7 +467,6 @@ Partial Public Class frmMain
                                 Set_gKepperFile_ToBlank()
                                 Exit Function
                             End If
-                            'Aug 27th 2012
                         End If
                     Next
                     Temp = gKeeperFile
@@ -502,7 +497,6 @@ Partial Public Class frmMain
                                 Set_gKepperFile_ToBlank()
                                 Exit Function
                             End If
-                            'Aug 27th 2012
                         End If
                     Next
                     Temp = gKeeperFile
@@ -534,7 +528,6 @@ Partial Public Class frmMain
                             Set_gKepperFile_ToBlank()
                             Exit Function
                         End If
-                        'Aug 27th 2012
                     End If
                 Next
                 Temp = gKeeperFile
