@@ -1065,11 +1065,11 @@ Module Module1
 
     ''RETURNS THE NUMBER OF DAYS BETWEEN THE TWO DATES.
     Public Function DifferenceInDates(ByVal theDate, ByVal TodaysDate) As Integer
-        Dim BlurbText As Integer
+        Dim NumberOfDays As Integer
         ' Positive when TodaysDate is later than theDate. The untyped parameters are converted to
         ' dates by DateDiff, so any value it cannot read as a date throws.
-        BlurbText = DateDiff("d", theDate, TodaysDate)
-        Return BlurbText
+        NumberOfDays = DateDiff("d", theDate, TodaysDate)
+        Return NumberOfDays
     End Function
 
     ''TEST ARRAY ITEM 0,7, THE DATE OF THE LATEST DRAWING, TO SEE IF THE DATABASE IS CURRENT.

@@ -21,7 +21,7 @@ Partial Public Class frmPrint
         'Backwards has columns starting on the left (Numerically), left column first
         NumberOfRounds = 0
         Dim PowerToTheNumberOfPlaysRemaining As Integer
-        Dim newMoneyBallNumber As String
+        Dim aOneGroupOfNumbers As String
         Dim myCharArray() As String
         Dim Index As Integer
         Dim Index1 As Integer
@@ -29,7 +29,7 @@ Partial Public Class frmPrint
         Dim k As Integer
         Dim AdvanceThroughRows As Integer
         Dim gAdjustment As Double
-        Dim MoneyBallNumber As Integer
+        Dim BallNumber As Integer
         Dim HighestPossibleLotteryNumber As Integer
         Dim HighestPossiblePowerBallNumber As Integer
         Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
@@ -60,9 +60,9 @@ Partial Public Class frmPrint
         While AdvanceThruArray < ArrayCount
 
             If gEnablePrinterTest = True Then
-                newMoneyBallNumber = "01 02 03 04 05 06"
+                aOneGroupOfNumbers = "01 02 03 04 05 06"
             Else
-                newMoneyBallNumber = aAllKeeperNumbers(AdvanceThruArray)
+                aOneGroupOfNumbers = aAllKeeperNumbers(AdvanceThruArray)
             End If
 
             AdvanceThruArray = AdvanceThruArray + 1
@@ -190,31 +190,31 @@ Partial Public Class frmPrint
                 Next Index1
             End If
             'Despite what method calls this function, it still acts like a keeper is being sent
-            myCharArray = Split(newMoneyBallNumber, " ")
+            myCharArray = Split(aOneGroupOfNumbers, " ")
             ' Only the first five fields are main numbers; Val turns "07" into 7, which indexes
             ' BlankArray directly. A value above HighestPossibleLotteryNumber stops the job with a
             ' warning, as the money ball does.
             For Index2 = 0 To 4
-                MoneyBallNumber = Val(myCharArray(Index2))
-                If MoneyBallNumber > HighestPossibleLotteryNumber Then
+                BallNumber = Val(myCharArray(Index2))
+                If BallNumber > HighestPossibleLotteryNumber Then
                     MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine & vbNewLine _
-                           & "The number you were trying to print was:  " & MoneyBallNumber & vbNewLine & vbNewLine _
+                           & "The number you were trying to print was:  " & BallNumber & vbNewLine & vbNewLine _
                            & "You may be trying to print old numbers. " & vbNewLine & vbNewLine _
                            & "The highest number now allowed is : " & HighestPossibleLotteryNumber, MsgBoxStyle.Critical, "The Lottery Picker 2007")
                     ev.Cancel = True
                     drawBrush.Dispose()
                     Exit Function
                 End If
-                BlankArray(MoneyBallNumber) = True
+                BlankArray(BallNumber) = True
             Next Index2
 
             ' The money ball comes from the last two characters, so "01 02 03 04 05 06" yields 6;
             ' the final field must therefore be two digits.
-            MoneyBallNumber = CInt(Microsoft.VisualBasic.Right(newMoneyBallNumber, 2))
-            If MoneyBallNumber > HighestPossiblePowerBallNumber Then
+            BallNumber = CInt(Microsoft.VisualBasic.Right(aOneGroupOfNumbers, 2))
+            If BallNumber > HighestPossiblePowerBallNumber Then
                 MsgBox("You are trying to print Money-Ball numbers that are higher than the Max number allowed." & vbNewLine _
                        & vbNewLine _
-                       & "The Money-Ball you were trying to print was:  " & MoneyBallNumber & vbNewLine _
+                       & "The Money-Ball you were trying to print was:  " & BallNumber & vbNewLine _
                         & vbNewLine _
                        & "You may be trying to print old numbers. " & vbNewLine _
                        & vbNewLine _
@@ -227,7 +227,7 @@ Partial Public Class frmPrint
                 drawBrush.Dispose()
                 Exit Function
             End If
-            BlankArrayMB(MoneyBallNumber) = True
+            BlankArrayMB(BallNumber) = True
             ' Boxes are filled only after the money ball passes validation, so a rejected play
             ' leaves no marks.
             For Index1 = 1 To HighestPossibleLotteryNumber
