@@ -162,10 +162,17 @@ Public Class ProgramDriver
         LastPosted = AnyForm().BeginInvoke(Action)
     End Sub
 
+    ''' <summary>
+    ''' The open windows of this program, leaving out those left by earlier starts.
+    ''' </summary>
+    Private Function OwnForms() As Form()
+        Return Application.OpenForms.Cast(Of Form).Where(Function(f) Not EarlierForms.Contains(f)).ToArray()
+    End Function
+
     Private Function AnyForm() As Control
         If MainForm IsNot Nothing AndAlso Not MainForm.IsDisposed Then Return MainForm
-        For Each OpenForm As Form In Application.OpenForms
-            If Not EarlierForms.Contains(OpenForm) AndAlso OpenForm.IsHandleCreated AndAlso Not OpenForm.IsDisposed Then Return OpenForm
+        For Each OpenForm As Form In OwnForms()
+            If OpenForm.IsHandleCreated AndAlso Not OpenForm.IsDisposed Then Return OpenForm
         Next
         Throw New InvalidOperationException("The program has no open window.")
     End Function
@@ -176,8 +183,8 @@ Public Class ProgramDriver
     Public Function FindForm(Of T As Form)() As T
         If StartError IsNot Nothing Then Throw New Exception("The program stopped", StartError)
         Try
-            For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If TypeOf OpenForm Is T AndAlso Not EarlierForms.Contains(OpenForm) AndAlso OpenForm.IsHandleCreated AndAlso OpenForm.Visible Then Return CType(OpenForm, T)
+            For Each OpenForm As Form In OwnForms()
+                If TypeOf OpenForm Is T AndAlso OpenForm.IsHandleCreated AndAlso OpenForm.Visible Then Return CType(OpenForm, T)
             Next
         Catch ex As InvalidOperationException
             ' The list changed while it was read; the caller asks again.
@@ -237,8 +244,8 @@ Public Class ProgramDriver
     End Function
 
     Public Function FindMessageBox() As Form
-        For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If OpenForm.GetType().Name = "MessageBoxForm" AndAlso OpenForm.Visible AndAlso Not EarlierForms.Contains(OpenForm) Then Return OpenForm
+        For Each OpenForm As Form In OwnForms()
+            If OpenForm.GetType().Name = "MessageBoxForm" AndAlso OpenForm.Visible Then Return OpenForm
         Next
         Return Nothing
     End Function
@@ -264,7 +271,7 @@ Public Class ProgramDriver
         Try
             ' A user closes the open dialogs before the main window; they are closed the same way.
             For Attempt As Integer = 1 To 10
-                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot MainForm AndAlso f.Visible AndAlso Not TypeOf f Is frmSplash AndAlso Not EarlierForms.Contains(f))
+                Dim Dialog As Form = OwnForms().LastOrDefault(Function(f) f IsNot MainForm AndAlso f.Visible AndAlso Not TypeOf f Is frmSplash)
                 If Dialog Is Nothing Then Exit For
                 Post(Sub() Dialog.Close())
                 WaitUntil(Function() Dialog.IsDisposed OrElse Not Dialog.Visible, "a dialog to close", 10)
@@ -290,7 +297,7 @@ Public Class ProgramDriver
     ''' thread could leave Mono's window system locked for every later start).
     ''' </summary>
     Public Sub WaitForEnd()
-        If Not UiThread.Join(5000) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) Not EarlierForms.Contains(f)) Then
+        If Not UiThread.Join(5000) AndAlso Not OwnForms().Any() Then
             ' Every window is closed, but Mono may send the end of the message loop to the thread
             ' of the first start in this process (a user's run has that one thread only); it is
             ' sent to this program's thread.
@@ -356,7 +363,7 @@ Public Class ProgramDriver
     Public Sub AnswerPrintDialog()
         Dim Dialog As Form = Nothing
         WaitUntil(Function()
-                      Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso Not EarlierForms.Contains(f))
+                      Dialog = OwnForms().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
                       Return Dialog IsNot Nothing
                   End Function, "the print dialog")
         Run(Sub() Dialog.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
