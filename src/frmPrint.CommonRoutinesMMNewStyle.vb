@@ -348,11 +348,7 @@ Partial Public Class frmPrint
                 ' Val turns "04" into 4, and a non-numeric token into 0, which only sets the
                 ' undrawn slot 0.
                 a = Val(num_array(count))
-                If a > total_lottery_numbers Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine + vbNewLine + "The number you were trying to print was:  " & CStr(a) + vbNewLine + vbNewLine + "You may be trying to print old numbers. " + vbNewLine + vbNewLine + "The highest number now allowed is : " & CStr(total_lottery_numbers), MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
-                    Exit While
-                End If
+                If NumberIsAboveTheMax(a, total_lottery_numbers, ev) Then Exit While
                 ' Main numbers above total_lottery_numbers stop the job with a warning, as the
                 ' bonus does.
                 lotteryPrintArray(a) = True
@@ -724,11 +720,7 @@ Partial Public Class frmPrint
             num_array = Split(gNumbers)
             For count = 0 To 4
                 a = Val(num_array(count))
-                If a > total_lottery_numbers Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine + vbNewLine + "The number you were trying to print was:  " & CStr(a) + vbNewLine + vbNewLine + "You may be trying to print old numbers. " + vbNewLine + vbNewLine + "The highest number now allowed is : " & CStr(total_lottery_numbers), MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
-                    Exit While
-                End If
+                If NumberIsAboveTheMax(a, total_lottery_numbers, ev) Then Exit While
                 ' Main numbers must not be negative; ones above total_lottery_numbers stop the
                 ' job with a warning.
                 lotteryPrintArray(a) = True
@@ -1041,11 +1033,7 @@ Partial Public Class frmPrint
             num_array = Split(gNumbers)
             For count = 0 To 4
                 a = Val(num_array(count))
-                If a > total_lottery_numbers Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine + vbNewLine + "The number you were trying to print was:  " & CStr(a) + vbNewLine + vbNewLine + "You may be trying to print old numbers. " + vbNewLine + vbNewLine + "The highest number now allowed is : " & CStr(total_lottery_numbers), MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
-                    Exit While
-                End If
+                If NumberIsAboveTheMax(a, total_lottery_numbers, ev) Then Exit While
                 lotteryPrintArray(a) = True
             Next
 

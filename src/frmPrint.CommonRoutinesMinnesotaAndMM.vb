@@ -243,14 +243,7 @@ Partial Public Class frmPrint
 
                 Dim NumberHi As Integer
                 NumberHi = CInt(Val(ParseNumbers(j)))
-                If NumberHi > HighestLotteryNumber Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf _
-                           & "The number you were trying to print was:  " & CStr(NumberHi) _
-                           & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf _
-                           & "The highest number now allowed is : " & CStr(HighestLotteryNumber), MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
-                    Exit Do
-                End If
+                If NumberIsAboveTheMax(NumberHi, HighestLotteryNumber, ev) Then Exit Do
                 AllLotteryNumbers(NumberHi) = True
 
             Next j
@@ -544,14 +537,7 @@ Partial Public Class frmPrint
 
                 Dim NumberHi As Integer
                 NumberHi = CInt(Val(ParseNumbers(j)))
-                If NumberHi > HighestLotteryNumber Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf _
-                           & "The number you were trying to print was:  " & CStr(NumberHi) _
-                           & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf _
-                           & "The highest number now allowed is : " & CStr(HighestLotteryNumber), MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
-                    Exit Do
-                End If
+                If NumberIsAboveTheMax(NumberHi, HighestLotteryNumber, ev) Then Exit Do
                 AllLotteryNumbers(NumberHi) = True
 
             Next j
@@ -768,14 +754,7 @@ Partial Public Class frmPrint
 
                 Dim NumberHi As Integer
                 NumberHi = CInt(Val(ParseNumbers(j)))
-                If NumberHi > HighestLotteryNumber Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf _
-                           & "The number you were trying to print was:  " & CStr(NumberHi) _
-                           & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf _
-                           & "The highest number now allowed is : " & CStr(HighestLotteryNumber), MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
-                    Exit Do
-                End If
+                If NumberIsAboveTheMax(NumberHi, HighestLotteryNumber, ev) Then Exit Do
                 AllLotteryNumbers(NumberHi) = True
 
             Next j

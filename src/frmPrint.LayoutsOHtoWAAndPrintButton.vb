@@ -424,9 +424,7 @@ EndRedFor:
 
             For n = 0 To 4
                 Num = Val(Everything(n))
-                If Num > MaxBoardLimit Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbCrLf & vbCrLf & "The number you were trying to print was:  " & CStr(Num) & vbCrLf & vbCrLf & "You may be trying to print old numbers. " & vbCrLf & vbCrLf & "The highest number now allowed is : " & CStr(MaxBoardLimit), vbCritical, "The Lottery Picker 2007")
-                    ev.Cancel = True
+                If NumberIsAboveTheMax(Num, MaxBoardLimit, ev) Then
                     solidBrush2.Dispose()
                     Exit Function
                 End If

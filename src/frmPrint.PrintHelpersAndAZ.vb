@@ -196,12 +196,7 @@ Partial Public Class frmPrint
             ' warning, as the money ball does.
             For Index2 = 0 To 4
                 BallNumber = Val(myCharArray(Index2))
-                If BallNumber > HighestPossibleLotteryNumber Then
-                    MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine & vbNewLine _
-                           & "The number you were trying to print was:  " & BallNumber & vbNewLine & vbNewLine _
-                           & "You may be trying to print old numbers. " & vbNewLine & vbNewLine _
-                           & "The highest number now allowed is : " & HighestPossibleLotteryNumber, MsgBoxStyle.Critical, "The Lottery Picker 2007")
-                    ev.Cancel = True
+                If NumberIsAboveTheMax(BallNumber, HighestPossibleLotteryNumber, ev) Then
                     drawBrush.Dispose()
                     Exit Function
                 End If
@@ -248,6 +243,20 @@ Partial Public Class frmPrint
         End While
         drawBrush.Dispose()
 
+    End Function
+
+    ''' <summary>
+    ''' Returns True when a main number of a kept play is above the highest number now allowed,
+    ''' after warning the user and cancelling the print job; the caller then stops drawing.
+    ''' </summary>
+    Public Function NumberIsAboveTheMax(ByVal Number As Integer, ByVal Highest As Integer, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) As Boolean
+        If Number <= Highest Then Return False
+        MsgBox("You are trying to print numbers that are higher than the Max number allowed." & vbNewLine & vbNewLine _
+               & "The number you were trying to print was:  " & CStr(Number) & vbNewLine & vbNewLine _
+               & "You may be trying to print old numbers. " & vbNewLine & vbNewLine _
+               & "The highest number now allowed is : " & CStr(Highest), MsgBoxStyle.Critical, "The Lottery Picker 2007")
+        ev.Cancel = True
+        Return True
     End Function
 
     ''' <summary>
