@@ -413,12 +413,12 @@ Partial Public Class frmAddKeeperNumbers
         'CHECKS FOR DUPLICATES AMONG TEXT BOXES.
         Dim IndexTwo As Integer
         ' Only the five main boxes are compared, so the bonus ball may repeat a main number.
-        ' Because i scans from 0, the lower-indexed box of a pair is flagged: if boxes 1 and 3
-        ' both hold 17, box 1 is marked.
+        ' The numbers are compared, so 7 and 07 are the same ball. Because i scans from 0, the
+        ' lower-indexed box of a pair is flagged: if boxes 1 and 3 both hold 17, box 1 is marked.
         For i = 0 To 4
             For IndexTwo = 0 To 4
                 If i <> IndexTwo Then
-                    If TB(i).Text = TB(IndexTwo).Text Then
+                    If Val(TB(i).Text) = Val(TB(IndexTwo).Text) Then
                         MsgBoxMessage = "Warning, two boxes may NOT have the same value within the first 5 white boxes!"
                         Msg1 = "Warning, two boxes may NOT have the same value within the first 5 white boxes!"
                         ShowErrorAndReset(i, Msg1, MsgBoxMessage)

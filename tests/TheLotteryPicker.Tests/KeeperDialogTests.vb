@@ -52,6 +52,9 @@ Public Class KeeperDialogTests
             Type(Program, Dialog, "1", "2", "19", "2", "12", "8")
             Program.Post(Sub() Dialog.btnEnterMoreNumbers.PerformClick())
             Assert.Equal("Warning, two boxes may NOT have the same value within the first 5 white boxes!", Program.AnswerMessage())
+            Type(Program, Dialog, "1", "2", "19", "02", "12", "8")
+            Program.Post(Sub() Dialog.btnEnterMoreNumbers.PerformClick())
+            Assert.Equal("Warning, two boxes may NOT have the same value within the first 5 white boxes!", Program.AnswerMessage())
             Assert.Equal(2, File.ReadAllLines(MineFile).Length)
             Program.Run(Sub() Dialog.Close())
         End Using
