@@ -329,10 +329,11 @@ Partial Public Class frmPrint
         strCurrentState = Strings.Left((gCurrentState), 2)
         WhatButtion = WhichMultiPlayIsSelected()
         ' Optional plays count only while the combo box is visible and Advance Play is checked; in
-        ' every other case the multiplier is 1. The combo box is also enabled on this path.
+        ' every other case the multiplier is 1. The combo box is also enabled on this path. Its
+        ' text can be edited, and an emptied box counts as no plays.
         If cboOptionalPlays.Visible = True And chkAdvancePlay.Checked = True Then
             cboOptionalPlays.Enabled = True
-            NumberOfOptionalPlays = CInt(cboOptionalPlays.Text)
+            NumberOfOptionalPlays = Val(cboOptionalPlays.Text)
         Else : NumberOfOptionalPlays = 1
         End If
         ' Select Case True runs the first case whose test is True, so Connecticut is routed to its
