@@ -600,13 +600,13 @@ Public Class frmLiveDrawingsUpdater
             ' reads the next.
             NumberString = ReadNumberStream.ReadLine
 
-            'Run Loop until end (Peek returns -1 at EOF)
+            'Run Loop until end (ReadLine returns Nothing at EOF)
             lstDatesNeeded.BeginUpdate()
             Dim Count As Integer = 0
-            ' Peek gives -1 at the end of the stream, which ends the loop. Each line is inserted
-            ' at index 0, so the list ends up in reverse file order, and the line read last, when
-            ' Peek already reports the end, is not inserted.
-            Do While ReadNumberStream.Peek >= 0
+            ' ReadLine gives Nothing at the end of the stream, which ends the loop, so the last
+            ' line is inserted too. Each line is inserted at index 0, so the list ends up in
+            ' reverse file order.
+            Do While NumberString IsNot Nothing
                 Count += 1
                 'Add Line
                 lstDatesNeeded.Items.Insert(0, NumberString)

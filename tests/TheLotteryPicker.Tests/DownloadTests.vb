@@ -111,8 +111,8 @@ Public Class DownloadTests
             Program.Run(Sub() Updater.btnInstallNewNumbers.PerformClick())
             Assert.Contains("PENDING", Program.Run(Function() Updater.RTB.Text))
 
-            ' The newest is posted now: a refresh reads the posts afresh and finds it.
-            ProgramDriver.Publish("www.megamillions.com", MegaResults, Missing.Reverse().Select(AddressOf MegaPost).Concat({"End of results"}).ToArray())
+            ' The newest is posted now, as the last line: a refresh reads the posts afresh and finds it.
+            ProgramDriver.Publish("www.megamillions.com", MegaResults, Missing.Reverse().Select(AddressOf MegaPost).ToArray())
             Program.Run(Sub() Updater.btnManualRefresh.PerformClick())
             Program.WaitUntil(Function() Program.Run(Function() Updater.lstDatesNeeded.Items.Count = 1 AndAlso Updater.btnInstallNewNumbers.Visible), "the newest drawing")
             Program.Run(Sub() Updater.btnInstallNewNumbers.PerformClick())
