@@ -228,7 +228,7 @@ Public Class frmLiveDrawingsUpdater
             End If
 
             ' OpenRead returns only after the server has answered, so reaching this line means the
-            ' connection worked; a failure jumps to the WebException handler instead.
+            ' connection worked; a failure jumps to the handler below instead.
             RTB.AppendText(ControlChars.CrLf)
             RTB.AppendText("Connection established!" & ControlChars.CrLf)
 
@@ -381,9 +381,10 @@ Public Class frmLiveDrawingsUpdater
             ' Refresh repaints the form now rather than at the next paint message.
             Me.Refresh()
 
-        Catch ex As System.Net.WebException
+        Catch ex As Exception
 
-            ' Showing Manual Refresh lets the user retry the download.
+            ' A failed connection or a reply without the expected drawings ends up here. Showing
+            ' Manual Refresh lets the user retry the download.
             btnManualRefresh.Visible = True
             RTB.AppendText("CONNECTION FAILED!" & ControlChars.CrLf & ControlChars.CrLf)
             RTB.SelectionColor = Color.Black
@@ -637,7 +638,7 @@ Public Class frmLiveDrawingsUpdater
             ' Due date of the next drawing after the one on file.
             SeventhDrawingOfLotteryDate = DateAdd(DateInterval.Day, DayOfNextDrawingOfLottery, FirstDrawingOfPickedRangeDate)
             ' The reformatted rows end with a 10-character date, so the last 10 characters of row
-            ' 0 give that row's drawing date; with no rows, Items(0) throws.
+            ' 0 give that row's drawing date; with no rows, Items(0) throws and the check fails.
             EighthDrawingOfLotteryDate = CDate(Strings.Right(lstHiddenListBox.Items(0), 10))
             NextDrawingDate = DateAdd(DateInterval.Day, DayOfNextDrawingOfLottery, EighthDrawingOfLotteryDate)
 
@@ -737,10 +738,10 @@ Public Class frmLiveDrawingsUpdater
             RTB.AppendText(ControlChars.CrLf)
             RTB.AppendText("Drawings found at: " & Now.ToShortTimeString)
 
-        Catch ex As System.Net.WebException
+        Catch ex As Exception
 
-            ' The client is disposed here too, because the Dispose on the normal path is skipped
-            ' when OpenRead or a read fails.
+            ' A failed connection or a reply without drawings ends up here. The client is disposed
+            ' here too, because the Dispose on the normal path is skipped when a step fails.
             ClientDownload.Dispose()
             btnManualRefresh.Visible = True
             RTB.AppendText("CONNECTION FAILED!" & ControlChars.CrLf & ControlChars.CrLf)

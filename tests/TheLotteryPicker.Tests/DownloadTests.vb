@@ -82,15 +82,22 @@ Public Class DownloadTests
             Assert.Equal(Missing(0).Substring(0, 17), Program.Items(Program.MainForm.lstAllNumbers)(0).Substring(0, 17))
         End Using
 
-        ' A drawing is due but the server is gone: the check fails and the program goes on.
+        ' A drawing is due but the server is gone, then answers with its header alone: the check
+        ' fails and the program goes on.
         HistoryLacking("PB", 1)
         ProgramDriver.StopServer()
-        Using Program = ProgramDriver.Start()
-            Dim Updater = OpenDownload(Program)
-            Assert.Contains("CONNECTION FAILED!", Program.Run(Function() Updater.RTB.Text))
-            Program.Run(Sub() Updater.btnClose.PerformClick())
-            Assert.False(Program.Ended)
-        End Using
+        For Each ServerAnswers In {False, True}
+            If ServerAnswers Then
+                ProgramDriver.Publish("www.powerball.com", PowerballResults, "Draw Date   WB1 WB2 WB3 WB4 WB5 PB  PP")
+                ProgramDriver.StartServer()
+            End If
+            Using Program = ProgramDriver.Start()
+                Dim Updater = OpenDownload(Program)
+                Assert.Contains("CONNECTION FAILED!", Program.Run(Function() Updater.RTB.Text))
+                Program.Run(Sub() Updater.btnClose.PerformClick())
+                Assert.False(Program.Ended)
+            End Using
+        Next
     End Sub
 
     <Fact>
@@ -110,6 +117,11 @@ Public Class DownloadTests
 
             Program.Run(Sub() Updater.btnInstallNewNumbers.PerformClick())
             Assert.Contains("PENDING", Program.Run(Function() Updater.RTB.Text))
+
+            ' A reply that holds no drawing fails the check, and the program goes on.
+            ProgramDriver.Publish("www.megamillions.com", MegaResults, "End of results")
+            Program.Run(Sub() Updater.btnManualRefresh.PerformClick())
+            Program.WaitUntil(Function() Program.Run(Function() Updater.RTB.Text.Contains("CONNECTION FAILED!")), "the failed check")
 
             ' The newest is posted now, as the last line: a refresh reads the posts afresh and finds it.
             ProgramDriver.Publish("www.megamillions.com", MegaResults, Missing.Reverse().Select(AddressOf MegaPost).ToArray())
