@@ -166,12 +166,16 @@ Public Class frmRandomNumbers
     Dim lThread As Object = New Threading.Thread(AddressOf GetRandonSumbersThread)
     ''' <summary>
     ''' Worker run that keeps building six-ball rows until the requested count of distinct rows is
-    ''' reached or every possible row has been found. Each row comes from GetRandomNumber. A row
-    ''' containing "00" stops the run with a message, a row with a repeated ball is dropped
-    ''' silently, and a row already made in this run is counted as a duplicate skipped. New rows are
-    ''' added checked to the list, and the counters and progress bar update as they arrive.
+    ''' reached, every possible row has been found or no new row comes up any more. Each row comes
+    ''' from GetRandomNumber. A row containing "00" stops the run with a message, a row with a
+    ''' repeated ball is dropped silently, and a row already made in this run is counted as a
+    ''' duplicate skipped. New rows are added checked to the list, and the counters and progress bar
+    ''' update as they arrive.
     ''' </summary>
     Public Sub GetRandonSumbersThread()
+        ' Controls may be changed only on the thread that made them: the run goes there, and this
+        ' thread waits for it, so IsAlive still tells the form that a run is on.
+        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf GetRandonSumbersThread)) : Exit Sub
 
         Dim RandomNumber As String       'Holds a genarated random number
         Dim KeepersAlreadyDrawn As Boolean        'Holds True if a number has already been drawn
@@ -182,6 +186,7 @@ Public Class frmRandomNumbers
         Dim ArrayOfRandomNumbersCounter As Long      'Holds a counter of the numbers in the ArrayOf Random Numbers
         Dim TotalNumbersComparedCounter As Integer ' This counter is used for the progress bar
         Dim FilledArray As Long                      'Holds the total number of possible combinations
+        Dim LastNewRowAttempt As Integer             'Holds the attempt that brought the last new row
         Dim GetTotalNumberOfCombinations As String = Trim(txtHowManyNumbersToGenerate.Text) ' There is no need to get this number everytime the lop runs, so keeo it out of the loop
         'Now I am going to go through and fecth the rows, depending on the column the user selected
         ReDim ArrayOfRandomNumbersWorker(0)
@@ -275,6 +280,7 @@ Public Class frmRandomNumbers
                     ' which Math.Round turns into 38.
                     lblPercentComplete.Text = Math.Round((ProgressBar1.Value / CType(GetTotalNumberOfCombinations, Double)) * 100).ToString & " Percent Complete..."
                     ArrayOfRandomNumbersCounter = ArrayOfRandomNumbersCounter + 1
+                    LastNewRowAttempt = TotalNumbersComparedCounter
                     ' The first row takes the array's initial empty slot at index 0, so no blank
                     ' entry stays in the array.
                     ReDim Preserve ArrayOfRandomNumbersWorker(ArrayOfRandomNumbersCounter - 1)
@@ -317,6 +323,13 @@ Public Class frmRandomNumbers
             'nothing gets updated in the ui if this is excluded, this is cruisal because if you
             'do not then you have to wait forever for the loop to finish
             System.Windows.Forms.Application.DoEvents()
+            ' Cancel has ended the waiting thread.
+            If Not lThread.IsAlive Then Exit Sub
+            ' Rows that repeat a ball are dropped, so fewer rows than FilledArray may be reachable.
+            ' Each reachable row has at least one chance in FilledArray at every attempt, so after
+            ' ten times that many attempts without a new row, a row left is still reachable less
+            ' than once in 20,000 runs.
+            If TotalNumbersComparedCounter - LastNewRowAttempt >= 10 * FilledArray Then Exit Do
         Loop
 
         'This ensures that the progressbar will get to 100 percent
@@ -378,8 +391,12 @@ Public Class frmRandomNumbers
         ' A zero ball skips the reroll and is returned as picked.
         If ThisIsTheNumber <> 0.0 Then 'Makes sure number is not 0
             ' Rerolls among the same top entries until Find_Number_Of_Duplicates finds the ball 0
-            ' times in the row built so far.
+            ' times in the row built so far. Once every entry has come up taken, the pick stands;
+            ' the row then repeats a ball and the run drops it.
+            Dim EntriesTaken As New List(Of Integer)
             Do Until HowManyFound = 0
+                If Not EntriesTaken.Contains(TheChoosenOne) Then EntriesTaken.Add(TheChoosenOne)
+                If EntriesTaken.Count = IndexToUse Then Exit Do
                 Randomize()
                 TheChoosenOne = Int(IndexToUse * Rnd() + 0)
                 CharacterLastTwo = Mid(FAKE_lstShowSelected_ListBox(TheChoosenOne), 12, 1)

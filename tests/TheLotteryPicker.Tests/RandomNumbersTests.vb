@@ -3,6 +3,18 @@
 ''' and added to the keeper file.
 ''' </summary>
 Public Class RandomNumbersTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' As on Windows under a debugger, a control changed off its own thread throws.
+    ''' </summary>
+    Public Sub New()
+        Control.CheckForIllegalCrossThreadCalls = True
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Control.CheckForIllegalCrossThreadCalls = False
+    End Sub
 
     Private Shared Sub Generate(ByVal Program As ProgramDriver, ByVal Dialog As frmRandomNumbers, ByVal Count As String, ByVal Depth As Integer)
         Program.Run(Sub()
@@ -65,6 +77,20 @@ Public Class RandomNumbersTests
                              Dialog.cboRandomPick.SelectedIndex = 1
                          End Sub)
             Assert.StartsWith("You must enter ONLY 'whole' NUMBERS", Program.AnswerMessage())
+        End Using
+
+        ' Ball 12 is the most drawn in the first two columns, so the one row of the most drawn balls
+        ' repeats it: the run ends with no row.
+        ProgramDriver.WriteHistory("PB", Enumerable.Range(0, 800).Select(Function(i) If(i Mod 2 = 0, "12," & (20 + i Mod 18), "0" & (1 + i Mod 8) & ",12") & ",30,40,50,10,2").ToArray())
+        Using Program = ProgramDriver.Start()
+            Program.Post(Sub() ProgramDriver.Field(Of Button)(Program.MainForm, "_btnRandomNumbers").PerformClick())
+            Dim Dialog = Program.WaitForForm(Of frmRandomNumbers)()
+            Program.Run(Sub()
+                            Dialog.txtHowManyNumbersToGenerate.Text = "1"
+                            Dialog.cboRandomPick.SelectedIndex = 0
+                        End Sub)
+            Program.WaitUntil(Function() Program.Run(Function() Dialog.lblWorkingMessage.Text = "Randomization Complete."), "the end of the run")
+            Assert.Empty(Program.Items(Dialog.ChkLstKeepers))
         End Using
     End Sub
 
