@@ -127,7 +127,8 @@ Public Class ProgramDriver
         Driver.UiThread.Start()
         Driver.WaitUntil(Function() Driver.FindForm(Of frmMain)() IsNot Nothing, "the main window")
         Driver.MainForm = Driver.FindForm(Of frmMain)()
-        Driver.WaitUntil(Function() Driver.Run(Function() Driver.MainForm.Visible AndAlso Not MainFormLoading AndAlso Not Driver.MainForm.TimerSplashClose.Enabled), "the end of loading")
+        ' The splash is disposed by the timer that the end of loading starts, so loading is over.
+        Driver.WaitUntil(Function() Driver.Run(Function() Driver.MainForm.Visible AndAlso Not MainFormLoading AndAlso Driver.MainForm.FS.IsDisposed), "the end of loading")
         ' With an out-of-date history the program says so once loaded; the user clicks OK.
         Dim Notice = Driver.FindForm(Of frmDB_OutOfDateMessage)()
         If Notice IsNot Nothing Then
